@@ -1,0 +1,195 @@
+Imports NPOI.HSSF.UserModel
+Imports SMSengine_reportes
+Imports ReportSettings = SMSengine_reportes.My.MySettings
+
+''' <summary>The reports program (002): jobs R1 to R6 and the rules they rest on.</summary>
+Public Class ReportsTests
+    Implements IDisposable
+
+    Private ReadOnly thisMonth As Date = Utils.GetFirstDayOfMonth(Now).Date
+
+    Public Sub New()
+        TestDb.Empty("messages", "messagesIn", "logCargadeDatos")
+        ReportSettings.Default.conexion = TestDb.ConnectionString
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ReportSettings.Default.conexion = TestDb.ConnectionString
+        ReportSettings.Default.Save()
+    End Sub
+
+    Private Shared Sub AddMessage(scheduled As Date, Optional body As String = "hola")
+        TestDb.Exec("INSERT INTO messages (status, recepient, type, scheduled, body) VALUES ('ENVIADO', '70000001', 'PRUEBA', @p0, @p1)", scheduled, body)
+    End Sub
+
+    Private Shared Sub AddReceived(fecha As Date)
+        TestDb.Exec("INSERT INTO messagesIn (referencia, fecha, tipo, telefono, mensaje) VALUES ('', @p0, 'SMS', '70000002', 'hola')", fecha)
+    End Sub
+
+    Private Shared Sub AddLoad(fecha As Date)
+        TestDb.Exec("INSERT INTO logCargadeDatos (fecha, tipo, mensajes) VALUES (@p0, 'MANUAL', 1)", fecha)
+    End Sub
+
+    <Fact>
+    Public Sub R1_StartShowsThisMonthInTheThreeTabs()
+        AddMessage(thisMonth)
+        AddMessage(thisMonth.AddSeconds(-1))
+        AddReceived(Now)
+        AddLoad(Now)
+        AddLoad(thisMonth.AddMonths(1))
+        Using f = Shown(New Main)
+            Assert.Equal("Conectado...", f.lbl_statusbar.Text)
+            Assert.Equal(thisMonth, f.desde3.Value.Date)
+            Assert.Equal(thisMonth.AddMonths(1).AddDays(-1), f.hasta2.Value.Date)
+            Assert.Equal(2, f.gridEnviados.Rows.Count)
+            Assert.Equal(2, f.gridRecibidos.Rows.Count)
+            Assert.Equal(2, f.gridCargas.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub R1_StartWithAFailingConnectionSaysSo()
+        ReportSettings.Default.conexion = "Host=localhost;Port=1;Database=x;Username=x;Password=x;Timeout=2"
+        Using boxes As New Dialogs, f = Shown(New Main)
+            Assert.Contains("No se pudo conectar", boxes.Captions)
+            Assert.Equal("Error al conectar a la Base de datos !", f.lbl_statusbar.Text)
+            Assert.Equal(1, f.gridEnviados.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub R2_EachTabRefreshesForItsOwnRange()
+        Dim day As New Date(2025, 3, 10)
+        For i As Integer = 0 To 3
+            AddMessage(day.AddDays(i).AddHours(23))
+            AddReceived(day.AddDays(i))
+            AddLoad(day.AddDays(i))
+        Next
+        Using f = Shown(New Main)
+            f.desde1.Value = day.AddDays(1) : f.hasta1.Value = day.AddDays(2)
+            Raise(f, "actualizar1_Click")
+            f.desde2.Value = day : f.hasta2.Value = day.AddDays(3)
+            Raise(f, "actualizar2_Click")
+            f.desde3.Value = day.AddDays(3) : f.hasta3.Value = day.AddDays(9)
+            Raise(f, "actualizar3_Click")
+            Assert.Equal(3, f.gridEnviados.Rows.Count)
+            Assert.Equal(5, f.gridRecibidos.Rows.Count)
+            Assert.Equal(2, f.gridCargas.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub R3_EachTabExportsToExcelWithItsHeader()
+        AddMessage(Now, "texto enviado")
+        AddReceived(Now)
+        AddLoad(Now)
+        Using f = Shown(New Main)
+            For Each export In {("xls1_Click", "body", "texto enviado"), ("xls2_Click", "telefono", "70000002"), ("xls3_Click", "tipo", "MANUAL")}
+                Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "reporte-" & export.Item1 & ".xls")
+                IO.File.Delete(path)
+                Using New Dialogs(Dialogs.SaveAs(path))
+                    Raise(f, export.Item1)
+                End Using
+                Using stream = IO.File.OpenRead(path)
+                    Dim sheet = New HSSFWorkbook(stream).GetSheetAt(0)
+                    Assert.Equal(1, sheet.LastRowNum)
+                    Dim header = sheet.GetRow(0).Cells.Select(Function(c) c.StringCellValue).ToList()
+                    Dim column As Integer = header.IndexOf(export.Item2)
+                    Assert.Equal(export.Item3, sheet.GetRow(1).GetCell(column).ToString())
+                End Using
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub R4_EachTabExportsToPdfPagedBySixtyRowsAndOpensIt()
+        For i As Integer = 1 To 130
+            AddMessage(thisMonth.AddMinutes(i), "mensaje " & i)
+        Next
+        AddReceived(Now)
+        AddLoad(Now)
+        Dim opened As String = IO.Path.Combine(If(Environment.GetEnvironmentVariable("TMPDIR"), "/tmp"), "smsengine-opened.log")
+        IO.File.Delete(opened)
+        Using f = Shown(New Main)
+            For Each export In {("pdf1_Click", 3), ("pdf2_Click", 1), ("pdf3_Click", 1)}
+                Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "reporte-" & export.Item1 & ".pdf")
+                IO.File.Delete(path)
+                Using New Dialogs(Dialogs.SaveAs(path))
+                    Raise(f, export.Item1)
+                End Using
+                Dim reader As New iTextSharp.text.pdf.PdfReader(path)
+                Assert.Equal(export.Item2, reader.NumberOfPages)
+                Assert.Contains("(id)", Text.Encoding.ASCII.GetString(reader.GetPageContent(reader.NumberOfPages)))
+                Dim waited As Integer = 0
+                While Not (IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened).Contains(path)) AndAlso waited < 5000
+                    Threading.Thread.Sleep(100) : waited += 100
+                End While
+                Assert.Contains(path, IO.File.ReadAllText(opened))
+            Next
+            Assert.Equal("*", f.gridEnviados.Rows(120).UserData)
+            Assert.Null(f.gridEnviados.Rows(121).UserData)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub R5_ConnectionDialogCancelKeepsAcceptSavesAndReloadsBadOneSaysSo()
+        Using f = Shown(New Main)
+            AddMessage(Now)
+            Using New Dialogs(Dialogs.Press("Cancelar"))
+                Raise(f, "btnConexion_Click")
+            End Using
+            Assert.Equal(1, f.gridEnviados.Rows.Count)
+
+            Dim accepted As String = TestDb.ConnectionString & ";Application Name=reportes"
+            Using New Dialogs(AddressOf New Answer(accepted).Give)
+                Raise(f, "btnConexion_Click")
+            End Using
+            ReportSettings.Default.Reload()
+            Assert.Equal(accepted, ReportSettings.Default.conexion)
+            Assert.Equal(2, f.gridEnviados.Rows.Count)
+            Assert.Equal("Conectado...", f.lbl_statusbar.Text)
+
+            Using boxes As New Dialogs(AddressOf New Answer("Host=localhost;Port=1;Database=x;Username=x;Password=x;Timeout=2").Give)
+                Raise(f, "btnConexion_Click")
+                Assert.Contains("No se pudo conectar", boxes.Captions)
+            End Using
+            Assert.Equal("Desconectado", f.lbl_statusbar.Text)
+        End Using
+    End Sub
+
+    ''' <summary>Types a connection string into the connection dialog; accepts every box.</summary>
+    Private Class Answer
+        Private ReadOnly connection As String
+        Public Sub New(connection As String)
+            Me.connection = connection
+        End Sub
+        Public Sub Give(f As Form)
+            Dim dialog = TryCast(f, SQL_Connection_Dialog.SQL_Connection_Dialog)
+            If dialog IsNot Nothing Then dialog.ConnectionString = connection
+            f.AcceptButton.PerformClick()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub R6_RibbonTabAndGridTabFollowEachOther()
+        Using f = Shown(New Main)
+            f.ribMenu.SelectedTab = f.ribRecibidos
+            Assert.Same(f.tab2, f.tabGrids.SelectedTab)
+            f.ribMenu.SelectedTab = f.ribCargas
+            Assert.Same(f.tab3, f.tabGrids.SelectedTab)
+            f.ribMenu.SelectedTab = f.ribEnviados
+            Assert.Same(f.tab1, f.tabGrids.SelectedTab)
+            For Each pair In {("tab2_Click", f.ribRecibidos), ("tab3_Click", f.ribCargas), ("tab1_Click", f.ribEnviados)}
+                Raise(f, pair.Item1)
+                Assert.Same(pair.Item2, f.ribMenu.SelectedTab)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MonthRangeKeepsTheTimeAndRollsOverTheYear()
+        Assert.Equal(New Date(2026, 12, 1, 15, 30, 0), Utils.GetFirstDayOfMonth(New Date(2026, 12, 18, 15, 30, 0)))
+        Assert.Equal(New Date(2026, 12, 31), Utils.GetLastDayOfMonth(New Date(2026, 12, 18, 15, 30, 0)))
+        Assert.Equal(New Date(2024, 2, 29), Utils.GetLastDayOfMonth(New Date(2024, 2, 1)))
+    End Sub
+End Class

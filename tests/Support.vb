@@ -1,0 +1,94 @@
+Imports Npgsql
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>The test database (db/create.sh makes smsengine_test) and plain SQL on it.</summary>
+Public Module TestDb
+
+    Public ReadOnly ConnectionString As String =
+        If(Environment.GetEnvironmentVariable("SMSENGINE_TEST_DB"), "Host=localhost;Database=smsengine_test;Username=smsengine;Password=smsengine")
+
+    Public Function Exec(sql As String, ParamArray values() As Object) As Object
+        Using cn As New NpgsqlConnection(ConnectionString), cmd As New NpgsqlCommand(sql, cn)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("p" & i, values(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Public Sub Empty(ParamArray tables() As String)
+        Exec("TRUNCATE " & String.Join(", ", tables) & " RESTART IDENTITY")
+    End Sub
+End Module
+
+''' <summary>
+''' Answers the modal boxes and dialogs that a handler shows while a test drives it, so none
+''' hangs: each is handed to the answer given (by default its accept button is pressed) and its
+''' caption is kept.
+''' </summary>
+Public NotInheritable Class Dialogs
+    Implements IDisposable
+
+    Public ReadOnly Captions As New List(Of String)
+    Private ReadOnly answer As Action(Of Form)
+    Private ReadOnly answered As New HashSet(Of Form)
+    Private ReadOnly timer As New Timer With {.Interval = 50}
+
+    Public Sub New(Optional answer As Action(Of Form) = Nothing)
+        Me.answer = If(answer, Sub(f) f.AcceptButton.PerformClick())
+        AddHandler timer.Tick, AddressOf Tick
+        timer.Start()
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not answered.Contains(x)).ToList()
+            answered.Add(f)
+            Captions.Add(f.Text)
+            answer(f)
+        Next
+    End Sub
+
+    ''' <summary>Types the file name into a file dialog and saves.</summary>
+    Public Shared Function SaveAs(path As String) As Action(Of Form)
+        Return Sub(f)
+                   For Each cb As ComboBox In AllControls(f).OfType(Of ComboBox)().Where(Function(c) c.Text.StartsWith("*."))
+                       cb.Text = path
+                   Next
+                   f.AcceptButton.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Presses the button with this text.</summary>
+    Public Shared Function Press(text As String) As Action(Of Form)
+        Return Sub(f) AllControls(f).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+    End Function
+
+    Public Shared Function AllControls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        timer.Dispose()
+    End Sub
+End Class
+
+''' <summary>Runs a form's own handlers the way its events do.</summary>
+Public Module Handlers
+
+    Public Function Raise(target As Object, handler As String, Optional e As EventArgs = Nothing) As Object
+        Dim m As MethodInfo = target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+        Dim result As Object = m.Invoke(target, If(m.GetParameters().Length = 0, Nothing, {target, If(e, EventArgs.Empty)}))
+        Application.DoEvents()
+        Return result
+    End Function
+
+    ''' <summary>Shows the form, so that its Load runs, and lets it paint.</summary>
+    Public Function Shown(Of T As Form)(f As T) As T
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+End Module
