@@ -45,3 +45,70 @@ CREATE TABLE logCargadeDatos (
     tiporecordatorio integer,
     registros        integer NOT NULL DEFAULT 0
 );
+
+-- Operators who sign in to the client; modulos is a comma-separated list of parametros MODULOS.
+CREATE TABLE usuarios (
+    id         serial PRIMARY KEY,
+    nombre     varchar(100),
+    habilitado boolean NOT NULL DEFAULT true,
+    usuario    varchar(50),
+    password   varchar(100),
+    modulos    text
+);
+
+-- Settings shared by the programs, by name.
+CREATE TABLE config (
+    id     serial PRIMARY KEY,
+    nombre varchar(50) NOT NULL UNIQUE,
+    valor  text
+);
+INSERT INTO config (nombre, valor) VALUES ('AUT_WINDOWS', 'False'), ('AUT_ROL', '');
+
+-- The operators' message templates and phone lists.
+CREATE TABLE plantillas (
+    id        serial PRIMARY KEY,
+    fecha     timestamp,
+    texto     text,
+    tipo      varchar(50),
+    idusuario integer
+);
+
+CREATE TABLE listas (
+    id        serial PRIMARY KEY,
+    nombre    varchar(100),
+    tipo      varchar(50),
+    idusuario integer
+);
+
+CREATE TABLE lista_numeros (
+    id       serial PRIMARY KEY,
+    idlista  integer,
+    telefono varchar(50)
+);
+
+-- Sends an operator schedules; messages.idenvio points here.
+CREATE TABLE EnviosProgramados (
+    id          serial PRIMARY KEY,
+    fecha       timestamp,
+    descripcion text,
+    idusuario   integer
+);
+
+-- Each load with its messages counted by status.
+CREATE VIEW estadoTodosEnvios AS
+SELECT l.fecha AS Fecha, l.id AS Id, l.tipo AS Tipo, l.comentarios,
+       COUNT(m.id) AS TotalSmsCargados,
+       COUNT(m.id) FILTER (WHERE m.status <> 'PENDIENTE') AS Procesados,
+       COUNT(m.id) FILTER (WHERE m.status = 'PENDIENTE') AS Pendientes,
+       COUNT(m.id) FILTER (WHERE m.status = 'EN COLA') AS EnCola,
+       COUNT(m.id) FILTER (WHERE m.status = 'ENVIANDO') AS Enviando,
+       COUNT(m.id) FILTER (WHERE m.status = 'ENVIADO') AS Enviados,
+       COUNT(m.id) FILTER (WHERE m.status = 'DESCARTADO') AS Cancelados,
+       COUNT(m.id) FILTER (WHERE m.status = 'ENTREGADO') AS Entregados,
+       COUNT(m.id) FILTER (WHERE m.result LIKE 'ENTREGADO%') AS EntregaConfirmada,
+       COUNT(m.id) FILTER (WHERE m.result LIKE 'NO ENTREGADO%') AS SinEntregarConfirmado
+FROM logCargadeDatos l LEFT JOIN messages m ON m.idcarga = l.id
+GROUP BY l.id;
+
+CREATE VIEW estadoEnviosHoy AS
+SELECT * FROM estadoTodosEnvios WHERE CAST(Fecha AS date) = current_date;

@@ -49,9 +49,9 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub R1_StartWithAFailingConnectionSaysSo()
-        ReportSettings.Default.conexion = "Host=localhost;Port=1;Database=x;Username=x;Password=x;Timeout=2"
+        ReportSettings.Default.conexion = BadConnection
         Using boxes As New Dialogs, f = Shown(New Main)
-            Assert.Contains("No se pudo conectar", boxes.Captions)
+            Assert.True(boxes.Saw("No se pudo conectar"))
             Assert.Equal("Error al conectar a la Base de datos !", f.lbl_statusbar.Text)
             Assert.Equal(1, f.gridEnviados.Rows.Count)
         End Using
@@ -141,7 +141,7 @@ Public Class ReportsTests
             Assert.Equal(1, f.gridEnviados.Rows.Count)
 
             Dim accepted As String = TestDb.ConnectionString & ";Application Name=reportes"
-            Using New Dialogs(AddressOf New Answer(accepted).Give)
+            Using New Dialogs(Dialogs.Connect(accepted))
                 Raise(f, "btnConexion_Click")
             End Using
             ReportSettings.Default.Reload()
@@ -149,26 +149,13 @@ Public Class ReportsTests
             Assert.Equal(2, f.gridEnviados.Rows.Count)
             Assert.Equal("Conectado...", f.lbl_statusbar.Text)
 
-            Using boxes As New Dialogs(AddressOf New Answer("Host=localhost;Port=1;Database=x;Username=x;Password=x;Timeout=2").Give)
+            Using boxes As New Dialogs(Dialogs.Connect(BadConnection))
                 Raise(f, "btnConexion_Click")
-                Assert.Contains("No se pudo conectar", boxes.Captions)
+                Assert.True(boxes.Saw("No se pudo conectar"))
             End Using
             Assert.Equal("Desconectado", f.lbl_statusbar.Text)
         End Using
     End Sub
-
-    ''' <summary>Types a connection string into the connection dialog; accepts every box.</summary>
-    Private Class Answer
-        Private ReadOnly connection As String
-        Public Sub New(connection As String)
-            Me.connection = connection
-        End Sub
-        Public Sub Give(f As Form)
-            Dim dialog = TryCast(f, SQL_Connection_Dialog.SQL_Connection_Dialog)
-            If dialog IsNot Nothing Then dialog.ConnectionString = connection
-            f.AcceptButton.PerformClick()
-        End Sub
-    End Class
 
     <Fact>
     Public Sub R6_RibbonTabAndGridTabFollowEachOther()

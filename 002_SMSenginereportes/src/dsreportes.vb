@@ -1,5 +1,3 @@
-Imports Npgsql
-
 ''' <summary>
 ''' Typed DataSet of the reports: the three tables its grids show, read from the shared PostgreSQL
 ''' database.
@@ -73,70 +71,24 @@ End Class
 
 Namespace dsreportesTableAdapters
 
-    ''' <summary>
-    ''' Reads one table of dsreportes for a range of days. The connection follows
-    ''' My.Settings.smsengineConnectionString, so a connection changed at run time is used by the
-    ''' next fill.
-    ''' </summary>
-    Public MustInherit Class ReportTableAdapter
-        Inherits System.ComponentModel.Component
-
-        Private _connection As NpgsqlConnection
-        Private ReadOnly selectSql As String
-
-        Public Property ClearBeforeFill As Boolean = True
-
-        Protected Sub New(selectSql As String)
-            Me.selectSql = selectSql
-        End Sub
-
-        Public ReadOnly Property Connection As NpgsqlConnection
-            Get
-                If _connection Is Nothing OrElse _connection.ConnectionString <> My.Settings.smsengineConnectionString Then
-                    _connection = New NpgsqlConnection(My.Settings.smsengineConnectionString)
-                End If
-                Return _connection
-            End Get
-        End Property
-
-        ''' <summary>Fills the rows whose date falls on a day from desde to hasta, both included.</summary>
-        Protected Function FillDays(table As DataTable, desde As Date, hasta As Date) As Integer
-            Using da As New NpgsqlDataAdapter(selectSql, Connection)
-                da.SelectCommand.Parameters.AddWithValue("desde", desde.Date)
-                da.SelectCommand.Parameters.AddWithValue("hasta", hasta.Date)
-                If ClearBeforeFill Then table.Clear()
-                Return da.Fill(table)
-            End Using
-        End Function
-    End Class
-
     Public Class messagesTableAdapter
-        Inherits ReportTableAdapter
-        Public Sub New()
-            MyBase.New("SELECT * FROM messages WHERE CAST(scheduled AS date) BETWEEN @desde AND @hasta ORDER BY id")
-        End Sub
+        Inherits TableAdapterBase
         Public Function FillByfecha(table As dsreportes.messagesDataTable, desde As Date, hasta As Date) As Integer
-            Return FillDays(table, desde, hasta)
+            Return Fill(table, "SELECT * FROM messages WHERE CAST(scheduled AS date) BETWEEN @p0 AND @p1 ORDER BY id", desde.Date, hasta.Date)
         End Function
     End Class
 
     Public Class messagesInTableAdapter
-        Inherits ReportTableAdapter
-        Public Sub New()
-            MyBase.New("SELECT * FROM messagesIn WHERE CAST(fecha AS date) BETWEEN @desde AND @hasta ORDER BY id")
-        End Sub
+        Inherits TableAdapterBase
         Public Function FillByfecha(table As dsreportes.messagesInDataTable, desde As Date, hasta As Date) As Integer
-            Return FillDays(table, desde, hasta)
+            Return Fill(table, "SELECT * FROM messagesIn WHERE CAST(fecha AS date) BETWEEN @p0 AND @p1 ORDER BY id", desde.Date, hasta.Date)
         End Function
     End Class
 
     Public Class logCargadeDatosTableAdapter
-        Inherits ReportTableAdapter
-        Public Sub New()
-            MyBase.New("SELECT * FROM logCargadeDatos WHERE CAST(fecha AS date) BETWEEN @desde AND @hasta ORDER BY id")
-        End Sub
+        Inherits TableAdapterBase
         Public Function FillByfecha(table As dsreportes.logCargadeDatosDataTable, desde As Date, hasta As Date) As Integer
-            Return FillDays(table, desde, hasta)
+            Return Fill(table, "SELECT * FROM logCargadeDatos WHERE CAST(fecha AS date) BETWEEN @p0 AND @p1 ORDER BY id", desde.Date, hasta.Date)
         End Function
     End Class
 End Namespace
