@@ -20,7 +20,7 @@ CREATE TABLE messages (
     isalert     boolean NOT NULL DEFAULT false,
     idenvio     integer,
     codigo      varchar(50),
-    priority    integer
+    priority    integer NOT NULL DEFAULT 2
 );
 
 -- Every SMS and call the modem receives.
@@ -62,7 +62,16 @@ CREATE TABLE config (
     nombre varchar(50) NOT NULL UNIQUE,
     valor  text
 );
-INSERT INTO config (nombre, valor) VALUES ('AUT_WINDOWS', 'False'), ('AUT_ROL', '');
+INSERT INTO config (nombre, valor) VALUES ('AUT_WINDOWS', 'False'), ('AUT_ROL', ''),
+    ('EMAIL_REPORTES', ''), ('EMAIL_SMS_RECIBIDOS', ''), ('EMAIL_CREDITO', '');
+
+-- Lists of values by kind; MODULOS names the programs an operator may use.
+CREATE TABLE parametros (
+    id    serial PRIMARY KEY,
+    tipo  varchar(50) NOT NULL,
+    valor varchar(100)
+);
+INSERT INTO parametros (tipo, valor) VALUES ('MODULOS', 'OPERADORES'), ('MODULOS', 'REPORTES'), ('MODULOS', 'WEB');
 
 -- The operators' message templates and phone lists.
 CREATE TABLE plantillas (
@@ -112,3 +121,38 @@ GROUP BY l.id;
 
 CREATE VIEW estadoEnviosHoy AS
 SELECT * FROM estadoTodosEnvios WHERE CAST(Fecha AS date) = current_date;
+
+-- Sources of the server's loads. CUOTAS: a debt's instalments, each reminded on its fechaenvio.
+CREATE TABLE cuotas (
+    id          serial PRIMARY KEY,
+    nombre      varchar(100),
+    telefono1   varchar(50),
+    numerodeuda integer,
+    numerocuota integer,
+    montocuota  numeric(12, 2),
+    moneda      varchar(10),
+    fechapago   date,
+    fechaenvio  date
+);
+
+-- MENSAJES: a number and its text, to send on fecha.
+CREATE TABLE cargamensajes (
+    id       serial PRIMARY KEY,
+    fecha    date,
+    telefono varchar(50),
+    mensaje  text
+);
+
+CREATE FUNCTION spTraerCuotas(dia date)
+RETURNS TABLE (nombre varchar, telefono1 varchar, numerodeuda integer, numerocuota integer, montocuota numeric,
+               moneda varchar, fechapago date, fechaenvio date)
+LANGUAGE sql AS $$
+    SELECT nombre, telefono1, numerodeuda, numerocuota, montocuota, moneda, fechapago, fechaenvio
+    FROM cuotas WHERE fechaenvio = dia ORDER BY id
+$$;
+
+CREATE FUNCTION spCargarMensajes(dia date)
+RETURNS TABLE (TELEFONO varchar, MENSAJE text)
+LANGUAGE sql AS $$
+    SELECT telefono, mensaje FROM cargamensajes WHERE fecha = dia ORDER BY id
+$$;

@@ -27,6 +27,10 @@ Public Class ApplicationLogFile
         Write("INFO", text)
     End Sub
 
+    Public Sub WriteToLog(ex As Exception)
+        Write("INFO", ex.ToString())
+    End Sub
+
     Public Sub WriteErrorToLog(text As String)
         Write("ERROR", text)
     End Sub

@@ -11,7 +11,7 @@ Imports Syncfusion.WinForms.Input
 Partial Public Class Main
     Inherits Form
 
-    Private Sub Main_Load(sender As Object, e As EventArgs)
+    Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim fecha = Now
 
         Me.Text = "SMS Motor - Modulo Procesador - - Un producto de EvteVan.example   " & Application.ProductVersion & " - Licenciado a " & My.Settings.empresa

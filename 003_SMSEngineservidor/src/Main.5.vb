@@ -413,11 +413,11 @@ Partial Public Class Main
 
 #Region "Rutinas en Main"
     'Rutina que se ejecuta cuando hay que detener
-    Private Sub config_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub config_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         log.WriteToLog("Aplicacion Cerrada:" & Now.ToString)
-        ' For mcore the modem is disconnected before the reference is cleared; any other value
+        ' For LIB1 the modem is disconnected before the reference is cleared; any other value
         ' closes the COM port of objetoSMS3 and disposes it.
-        If LibModem = "mcore" Then
+        If LibModem = "LIB1" Then
             objetoSMS1.Disconnect()
             objetoSMS1 = Nothing
         Else
@@ -549,7 +549,7 @@ Partial Public Class Main
 
 
 
-    Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             If MessageBox.Show("Cerrar el programa?", "Salir del programa", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                 e.Cancel = False

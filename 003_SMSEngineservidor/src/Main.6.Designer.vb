@@ -41,5 +41,5 @@ Partial Class Main
     Friend WithEvents txtCelNotificarExpiracion As C1.Win.C1Ribbon.RibbonTextBox
     Friend WithEvents txtEmailNotificarExpiracion As C1.Win.C1Ribbon.RibbonTextBox
     Friend WithEvents RibbonGroup7 As C1.Win.C1Ribbon.RibbonGroup
-    Protected WithEvents objetoSMS1 As mCore.SMS
+    Protected WithEvents objetoSMS1 As New mCore.SMS
 End Class

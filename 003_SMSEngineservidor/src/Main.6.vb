@@ -5,7 +5,7 @@ Imports System.Threading
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Shared log As ApplicationLogFile
+    Shared log As New ApplicationLogFile(ApplicationLogFile.DateEncodingType.YYYYMMDD, True, DateFormat.GeneralDate)
 
     'llena la lista seleccionada en el datasource
     Public Sub separarlista(ByRef objcheck As ListView, ByRef objtxt As TextBox)

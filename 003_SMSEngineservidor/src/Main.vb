@@ -15,7 +15,7 @@ Partial Public Class Main
     ''' Not WithEvents, so no Handles clause can bind to this object's events; any handlers need
     ''' AddHandler. Protected rather than Private, so a derived form can reach it.
     ''' </summary>
-    Protected objetoSMS3 As GSMSMS
+    Protected objetoSMS3 As New GSMSMS
     ''' <summary>
     ''' Class-level Dim is Private. Every partial file of Main shares these fields, but code outside
     ''' the class cannot see them.
@@ -62,8 +62,8 @@ Partial Public Class Main
     ''' A DataTable is only safe for concurrent reads. An adapter-and-table set filled inside a
     ''' BackgroundWorker must not be filled or edited from the UI thread at the same time.
     ''' </summary>
-    Dim daMensajes As DsMensajesTableAdapters.messagesMethodsTableAdapter
-    Dim dtMensajes As DsMensajes.messagesMethodsDataTable
+    Dim daMensajes As New DsMensajesTableAdapters.messagesMethodsTableAdapter
+    Dim dtMensajes As New DsMensajes.messagesMethodsDataTable
     ''' <summary>
     ''' This row belongs to dtMensajes. Clearing or refilling that table removes it, so it must not
     ''' be used after either call.
@@ -74,51 +74,51 @@ Partial Public Class Main
     ''' This is a second, independent messagesMethods set. Filling one table leaves the other
     ''' untouched, so each set can be used on its own thread.
     ''' </summary>
-    Dim daMensajes1 As DsMensajesTableAdapters.messagesMethodsTableAdapter
-    Dim dtMensajes1 As DsMensajes.messagesMethodsDataTable
+    Dim daMensajes1 As New DsMensajesTableAdapters.messagesMethodsTableAdapter
+    Dim dtMensajes1 As New DsMensajes.messagesMethodsDataTable
     Dim drMensajes1 As DsMensajes.messagesMethodsRow
 
-    Dim daMensajesEnvios As DsMensajesTableAdapters.messagesMethods1TableAdapter
+    Dim daMensajesEnvios As New DsMensajesTableAdapters.messagesMethods1TableAdapter
 
 
-    Dim daMensajesPendiente As DsMensajesTableAdapters.messagesMethods2TableAdapter
-    Dim dtMensajesPendiente As DsMensajes.messagesMethods2DataTable
+    Dim daMensajesPendiente As New DsMensajesTableAdapters.messagesMethods2TableAdapter
+    Dim dtMensajesPendiente As New DsMensajes.messagesMethods2DataTable
     Dim drMensajesPendiente As DsMensajes.messagesMethods2Row
 
     ''' <summary>
     ''' This adapter is a separate instance from the designer's MessagesInTableAdapter, so filling
     ''' dtmensajesin does not change the bound MessagesInBindingSource data.
     ''' </summary>
-    Dim damensajesin As DsMensajesTableAdapters.messagesInTableAdapter
-    Dim dtmensajesin As DsMensajes.messagesInDataTable
+    Dim damensajesin As New DsMensajesTableAdapters.messagesInTableAdapter
+    Dim dtmensajesin As New DsMensajes.messagesInDataTable
     Dim drmensajesin As DsMensajes.messagesInRow
 
-    Dim daCargarCuotas As DsMensajesTableAdapters.spTraerCuotasTableAdapter
-    Dim dtCargarCuotas As DsMensajes.spTraerCuotasDataTable
+    Dim daCargarCuotas As New DsMensajesTableAdapters.spTraerCuotasTableAdapter
+    Dim dtCargarCuotas As New DsMensajes.spTraerCuotasDataTable
     Dim drCargarCuotas As DsMensajes.spTraerCuotasRow
 
 
-    Dim daCargarMensajes As DsMensajesTableAdapters.spCargarMensajesTableAdapter
-    Dim dtCargarMensajes As DsMensajes.spCargarMensajesDataTable
+    Dim daCargarMensajes As New DsMensajesTableAdapters.spCargarMensajesTableAdapter
+    Dim dtCargarMensajes As New DsMensajes.spCargarMensajesDataTable
     Dim drCargarMensajes As DsMensajes.spCargarMensajesRow
 
-    Dim daConfig As DsMensajesTableAdapters.configTableAdapter
-    Dim dtConfig As DsMensajes.configDataTable
+    Dim daConfig As New DsMensajesTableAdapters.configTableAdapter
+    Dim dtConfig As New DsMensajes.configDataTable
     Dim drConfig As DsMensajes.configRow
 
-    Dim daLogcargas As DsMensajesTableAdapters.logCargadeDatosTableAdapter
+    Dim daLogcargas As New DsMensajesTableAdapters.logCargadeDatosTableAdapter
 
-    Dim daCargaHoy As DsMensajesTableAdapters.logCargadeDatos1TableAdapter
+    Dim daCargaHoy As New DsMensajesTableAdapters.logCargadeDatos1TableAdapter
 
 
     ''' <summary>
     ''' This is also separate from the designer's MessagesTableAdapter. Both share the same
     ''' generated type but keep their own connection and commands.
     ''' </summary>
-    Dim daMessages As DsMensajesTableAdapters.messagesTableAdapter
+    Dim daMessages As New DsMensajesTableAdapters.messagesTableAdapter
 
 
-    Private mail As Mailer
+    Private mail As New Mailer
 
 
 #End Region

@@ -2554,7 +2554,6 @@ Partial Class Main
         '
         Me.MessagesBindingSource.DataMember = "messages"
         Me.MessagesBindingSource.DataSource = Me.DsMensajes
-        Me.MessagesBindingSource.Sort = "id desc"
         '
         'MessagesTableAdapter
         '
@@ -2645,6 +2644,8 @@ Partial Class Main
         CType(Me.ParametrosBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.SpTraerCuotasTableAdapterBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MessagesBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Set once bound: Mono's BindingSource refuses a sort while it is being initialized.
+        Me.MessagesBindingSource.Sort = "id desc"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
