@@ -555,6 +555,7 @@ Namespace C1.Win.C1Ribbon
             Items = New RibbonItemCollection(Me)
             AddHandler Items.Changed, AddressOf ItemsChanged
             AddHandler Box.SelectedIndexChanged, Sub() If CanRaise() Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+            AddHandler Box.KeyPress, Sub(sender, e) e.Handled = DropDownStyle = RibbonComboBoxStyle.DropDownList
             Mark()
             Fit()
         End Sub
@@ -568,14 +569,8 @@ Namespace C1.Win.C1Ribbon
         ''' <summary>The entries; the list shows the Text of each.</summary>
         Public ReadOnly Property Items As RibbonItemCollection
 
+        ''' <summary>DropDownList lets a person only pick an entry; text set by code shows either way.</summary>
         Public Property DropDownStyle As RibbonComboBoxStyle
-            Get
-                Return If(Box.DropDownStyle = ComboBoxStyle.DropDownList, RibbonComboBoxStyle.DropDownList, RibbonComboBoxStyle.DropDown)
-            End Get
-            Set(value As RibbonComboBoxStyle)
-                Box.DropDownStyle = If(value = RibbonComboBoxStyle.DropDownList, ComboBoxStyle.DropDownList, ComboBoxStyle.DropDown)
-            End Set
-        End Property
 
         Public Property SelectedIndex As Integer
             Get
@@ -587,7 +582,7 @@ Namespace C1.Win.C1Ribbon
             End Set
         End Property
 
-        ''' <summary>Text matching an entry selects it; other text shows only in the DropDown style (DropDownList then shows nothing).</summary>
+        ''' <summary>Text matching an entry selects it; other text shows as it is.</summary>
         Public Overrides Property Text As String
             Get
                 Return Box.Text
@@ -595,7 +590,7 @@ Namespace C1.Win.C1Ribbon
             Set(value As String)
                 Dim index = Box.FindStringExact(value)
                 Box.SelectedIndex = index
-                If index < 0 AndAlso Box.DropDownStyle = ComboBoxStyle.DropDown Then Box.Text = value
+                If index < 0 Then Box.Text = value
                 Mark()
             End Set
         End Property

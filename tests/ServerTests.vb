@@ -6,46 +6,7 @@ Imports ServerSettings = SMSEngine_servidor.My.MySettings
 ''' check: what follows the check is run here by calling it, as the load would.
 ''' </summary>
 Public Class ServerTests
-    Implements IDisposable
-
-    Private ReadOnly settings As ServerSettings = ServerSettings.Default
-    Private ReadOnly modemFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "smsengine-modem")
-
-    Public Sub New()
-        TestDb.Empty("messages", "messagesIn", "logCargadeDatos")
-        settings.conexion = TestDb.ConnectionString
-        settings.Puerto = "COM4"
-        Environment.SetEnvironmentVariable("SIMULATED_MODEM_DIR", modemFolder)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        settings.Reset()
-        settings.conexion = TestDb.ConnectionString
-        settings.Save()
-    End Sub
-
-    ''' <summary>Starts the server as a user does: the expiry message is shown and accepted.</summary>
-    Private Function Started(Optional boxes As Dialogs = Nothing) As Main
-        Using If(boxes Is Nothing, New Dialogs, Nothing)
-            Return Shown(New Main)
-        End Using
-    End Function
-
-    ''' <summary>Closes the server as a user does, answering its question.</summary>
-    Private Shared Sub Closed(f As Main, Optional answer As String = "Yes")
-        Using New Dialogs(Dialogs.Press(answer))
-            f.Close()
-            Application.DoEvents()
-        End Using
-    End Sub
-
-    ''' <summary>Connects the simulated modem on the saved port, as the load does after the licence check.</summary>
-    Private Shared Sub Connect(f As Main)
-        Using boxes As New Dialogs
-            f.ConectarModem()
-            Assert.Empty(boxes.Seen)
-        End Using
-    End Sub
+    Inherits ServerTest
 
     <Fact>
     Public Sub S1_StartShowsSettingsThenStopsAtTheExpiredLicence()
@@ -113,4 +74,60 @@ Public Class ServerTests
         Assert.True(other.Connect())
         other.Disconnect()
     End Sub
+End Class
+
+''' <summary>
+''' A test of the server: the test database, the saved port of the simulated modem and a folder
+''' for it; the settings go back to their defaults afterwards.
+''' </summary>
+Public MustInherit Class ServerTest
+    Implements IDisposable
+
+    Protected ReadOnly settings As ServerSettings = ServerSettings.Default
+    Protected ReadOnly modemFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "smsengine-modem")
+
+    Public Sub New()
+        TestDb.Empty("messages", "messagesIn", "logCargadeDatos")
+        settings.Reset()
+        settings.conexion = TestDb.ConnectionString
+        settings.Puerto = "COM4"
+        If IO.Directory.Exists(modemFolder) Then IO.Directory.Delete(modemFolder, True)
+        Environment.SetEnvironmentVariable("SIMULATED_MODEM_DIR", modemFolder)
+    End Sub
+
+    Private ReadOnly servers As New List(Of Main)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Main In servers.Where(Function(s) Not s.IsDisposed)
+            Closed(f)
+        Next
+        settings.Reset()
+        settings.conexion = TestDb.ConnectionString
+        settings.Save()
+    End Sub
+
+    ''' <summary>Starts the server as a user does: the expiry message is shown and accepted.</summary>
+    Protected Function Started(Optional boxes As Dialogs = Nothing) As Main
+        Using If(boxes Is Nothing, New Dialogs, Nothing)
+            servers.Add(Shown(New Main))
+            Return servers.Last()
+        End Using
+    End Function
+
+    ''' <summary>Closes the server as a user does, answering its question.</summary>
+    Protected Shared Sub Closed(f As Main, Optional answer As String = "Yes")
+        Using New Dialogs(Dialogs.Press(answer))
+            f.Close()
+            Application.DoEvents()
+        End Using
+    End Sub
+
+    ''' <summary>Connects the simulated modem on the saved port, as the load does after the licence check.</summary>
+    Protected Shared Sub Connect(f As Main)
+        Using boxes As New Dialogs
+            f.ConectarModem()
+            Assert.Empty(boxes.Seen)
+        End Using
+    End Sub
+
 End Class

@@ -109,13 +109,31 @@ End Class
 ''' <summary>Runs a form's own handlers the way its events do.</summary>
 Public Module Handlers
 
-    Public Function Raise(target As Object, handler As String, Optional e As EventArgs = Nothing) As Object
-        Dim m As MethodInfo = target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+    ''' <summary>Runs a handler of the form, as its event does.</summary>
+    Public Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
+        Run(target, handler, target, If(e, EventArgs.Empty))
+    End Sub
+
+    ''' <summary>Runs a method of the form, private ones too.</summary>
+    Public Function Run(target As Object, method As String, ParamArray args() As Object) As Object
+        Dim m As MethodInfo = target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
         Using If(Dialogs.Current Is Nothing, New Dialogs, Nothing)
-            Dim result As Object = m.Invoke(target, If(m.GetParameters().Length = 0, Nothing, {target, If(e, EventArgs.Empty)}))
+            Dim result As Object = m.Invoke(target, args)
             Application.DoEvents()
             Return result
         End Using
+    End Function
+
+    ''' <summary>Lets the form work (its timers, workers and the modem's events) until the condition holds.</summary>
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 15) As Boolean
+        Dim until As Date = Now.AddSeconds(seconds)
+        Using If(Dialogs.Current Is Nothing, New Dialogs, Nothing)
+            While Not condition() AndAlso Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
+        End Using
+        Return condition()
     End Function
 
     ''' <summary>Shows the form, so that its Load runs, and lets it paint.</summary>
