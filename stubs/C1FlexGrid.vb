@@ -424,6 +424,12 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
+            ' A list filled on a worker thread is measured on the grid's own thread: Mono's drawing
+            ' libraries are not safe to use from two threads at once.
+            If IsHandleCreated AndAlso InvokeRequired Then
+                BeginInvoke(New Action(Sub() OnDataBindingComplete(e)))
+                Return
+            End If
             MyBase.OnDataBindingComplete(e)
             If e.ListChangedType = ListChangedType.Reset Then
                 _rows.Reset()

@@ -159,6 +159,7 @@ Namespace Syncfusion.WinForms.DataGrid
 
         ' Raised once the rows are bound: from then on the grid follows the bound list for sizes and totals.
         Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
+            If OnOtherThread(Sub() OnDataBindingComplete(e)) Then Return
             MyBase.OnDataBindingComplete(e)
             Dim bound = If(DataSource Is Nothing OrElse BindingContext Is Nothing, Nothing,
                            TryCast(BindingContext(DataSource, DataMember), CurrencyManager))
@@ -172,12 +173,23 @@ Namespace Syncfusion.WinForms.DataGrid
             UpdateSummary()
         End Sub
 
+        ''' <summary>
+        ''' A list filled on a worker thread is measured and summed on the grid's own thread: Mono's
+        ''' drawing libraries are not safe to use from two threads at once.
+        ''' </summary>
+        Private Function OnOtherThread(work As Action) As Boolean
+            If Not IsHandleCreated OrElse Not InvokeRequired Then Return False
+            BeginInvoke(work)
+            Return True
+        End Function
+
         ' Values the cells cannot show are left as they are instead of raising a dialog.
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
             MyBase.OnDataError(False, e)
         End Sub
 
         Private Sub BoundListChanged(sender As Object, e As ListChangedEventArgs)
+            If OnOtherThread(Sub() BoundListChanged(sender, e)) Then Return
             If e.ListChangedType = ListChangedType.Reset Then ResizeColumns()
             UpdateSummary()
         End Sub

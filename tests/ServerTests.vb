@@ -84,7 +84,7 @@ Public MustInherit Class ServerTest
     Implements IDisposable
 
     Protected ReadOnly settings As ServerSettings = ServerSettings.Default
-    Protected ReadOnly modemFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "smsengine-modem")
+    Protected ReadOnly modemFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "smsengine-modem-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         TestDb.Empty("messages", "messagesIn", "logCargadeDatos")

@@ -334,7 +334,7 @@ Namespace DsMensajesTableAdapters
 
         ''' <summary>A command whose parameters take their values from the row's columns of the same names.</summary>
         Private Function RowCommand(sql As String, columns As IEnumerable(Of String)) As Npgsql.NpgsqlCommand
-            Dim cmd As New Npgsql.NpgsqlCommand(sql, Connection)
+            Dim cmd As New Npgsql.NpgsqlCommand(sql, NewConnection())
             For Each column As String In columns
                 cmd.Parameters.Add(New Npgsql.NpgsqlParameter With {.ParameterName = column, .SourceColumn = column,
                                    .SourceVersion = If(column = "id", DataRowVersion.Original, DataRowVersion.Current)})

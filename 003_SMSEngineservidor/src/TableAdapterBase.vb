@@ -3,8 +3,9 @@ Imports Npgsql
 ''' <summary>
 ''' Base of the typed TableAdapters of the three programs (the reports and the client compile this
 ''' file too): runs SQL whose values are the parameters @p0, @p1… on the shared PostgreSQL database.
-''' The connection follows the program's connection-string setting, so a connection changed at run
-''' time is used by the next call.
+''' Each call takes its own pooled connection from the program's connection-string setting, so a
+''' connection changed at run time is used by the next call, and the server's worker threads and
+''' modem events can use one adapter at the same time.
 ''' </summary>
 Public MustInherit Class TableAdapterBase
     Inherits System.ComponentModel.Component
@@ -13,14 +14,17 @@ Public MustInherit Class TableAdapterBase
 
     Public Property ClearBeforeFill As Boolean = True
 
+    ''' <summary>A connection of this adapter, which the programs open to test the database.</summary>
     Public ReadOnly Property Connection As NpgsqlConnection
         Get
-            If _connection Is Nothing OrElse _connection.ConnectionString <> My.Settings.SMSEngineConnectionString Then
-                _connection = New NpgsqlConnection(My.Settings.SMSEngineConnectionString)
-            End If
+            If _connection Is Nothing Then _connection = NewConnection()
             Return _connection
         End Get
     End Property
+
+    Protected Shared Function NewConnection() As NpgsqlConnection
+        Return New NpgsqlConnection(My.Settings.SMSEngineConnectionString)
+    End Function
 
     Protected Function Fill(table As DataTable, sql As String, ParamArray values() As Object) As Integer
         Using da As New NpgsqlDataAdapter(Command(sql, values))
@@ -31,33 +35,30 @@ Public MustInherit Class TableAdapterBase
 
     Protected Function Execute(sql As String, ParamArray values() As Object) As Integer
         Using cmd As NpgsqlCommand = Command(sql, values)
-            Return Opened(Function() cmd.ExecuteNonQuery())
+            Return Opened(cmd.Connection, Function() cmd.ExecuteNonQuery())
         End Using
     End Function
 
     Protected Function Scalar(sql As String, ParamArray values() As Object) As Object
         Using cmd As NpgsqlCommand = Command(sql, values)
-            Return Opened(Function() cmd.ExecuteScalar())
+            Return Opened(cmd.Connection, Function() cmd.ExecuteScalar())
         End Using
     End Function
 
     Private Function Command(sql As String, values() As Object) As NpgsqlCommand
-        Dim cmd As New NpgsqlCommand(sql, Connection)
+        Dim cmd As New NpgsqlCommand(sql, NewConnection())
         For i As Integer = 0 To values.Length - 1
             cmd.Parameters.AddWithValue("p" & i, If(values(i), DBNull.Value))
         Next
         Return cmd
     End Function
 
-    ''' <summary>Runs the call on the open connection, opening and closing it when it was closed.</summary>
-    Private Function Opened(Of T)(run As Func(Of T)) As T
-        Dim wasClosed As Boolean = Connection.State = ConnectionState.Closed
-        If wasClosed Then Connection.Open()
-        Try
+    ''' <summary>Runs the call on the connection opened for it.</summary>
+    Private Shared Function Opened(Of T)(cn As NpgsqlConnection, run As Func(Of T)) As T
+        Using cn
+            cn.Open()
             Return run()
-        Finally
-            If wasClosed Then Connection.Close()
-        End Try
+        End Using
     End Function
 End Class
 
