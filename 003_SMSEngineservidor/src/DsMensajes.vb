@@ -226,6 +226,13 @@ Partial Public Class DsMensajes
         Public Sub New()
             MyBase.New("usuarios", {"id", GetType(Integer), "nombre", GetType(String), "habilitado", GetType(Boolean),
                                     "usuario", GetType(String), "password", GetType(String), "modulos", GetType(String)})
+            Columns("habilitado").DefaultValue = True
+            ' New operators get ids -1, -2… until the database gives them theirs.
+            With Columns("id")
+                .AutoIncrement = True
+                .AutoIncrementSeed = -1
+                .AutoIncrementStep = -1
+            End With
         End Sub
     End Class
 
@@ -432,7 +439,7 @@ Namespace DsMensajesTableAdapters
         Inherits TableAdapterBase
 
         Public Overloads Function Fill(table As DsMensajes.spTraerCuotasDataTable, fecha As Date) As Integer
-            Return Fill(table, "SELECT * FROM spTraerCuotas(@p0)", fecha.Date)
+            Return Fill(table, "SELECT * FROM spTraerCuotas(CAST(@p0 AS date))", fecha.Date)
         End Function
     End Class
 
@@ -440,7 +447,7 @@ Namespace DsMensajesTableAdapters
         Inherits TableAdapterBase
 
         Public Overloads Function Fill(table As DsMensajes.spCargarMensajesDataTable, fecha As Date) As Integer
-            Return Fill(table, "SELECT * FROM spCargarMensajes(@p0)", fecha.Date)
+            Return Fill(table, "SELECT * FROM spCargarMensajes(CAST(@p0 AS date))", fecha.Date)
         End Function
     End Class
 

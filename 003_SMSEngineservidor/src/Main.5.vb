@@ -592,13 +592,18 @@ Partial Public Class Main
     Private Sub BtnGuardOperador_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGuardOperador.Click
 
         ' EndEdit commits the pending edit to the dataset before UpdateAll writes it. Without it,
-        ' the row being edited would not be saved.
+        ' the row being edited would not be saved. Mono's EndEdit does not take the values from the
+        ' bound controls as .NET does, so they are written to the row first.
+        For Each b As Binding In CType(Me.BindingContext(Me.UsuariosBindingSource), CurrencyManager).Bindings
+            b.WriteValue()
+        Next
         Me.UsuariosBindingSource.EndEdit()
         Me.TableAdapterManager.UpdateAll(Me.DsMensajes)
     End Sub
 
     Private Sub BtnNvoOperador_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNvoOperador.Click
-        Me.UsuariosBindingSource.AddNew()
+        ' Mono's AddNew leaves the position where it was, so the new row is made the current one.
+        Me.UsuariosBindingSource.Position = Me.UsuariosBindingSource.IndexOf(Me.UsuariosBindingSource.AddNew())
     End Sub
 
 

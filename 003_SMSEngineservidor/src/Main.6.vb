@@ -392,6 +392,8 @@ Partial Public Class Main
     ''' box.
     ''' </summary>
     Private Sub UsuariosBindingSource_PositionChanged(sender As Object, e As EventArgs) Handles UsuariosBindingSource.PositionChanged
+        ' Mono raises this before the bound controls show the new operator, so the modules are read first.
+        ModulosTextBox.DataBindings("Text").ReadValue()
         separarlista(chklistviewModulos, ModulosTextBox)
     End Sub
 

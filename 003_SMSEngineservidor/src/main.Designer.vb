@@ -2460,7 +2460,8 @@ Partial Class Main
         Me.HabilitadoCheckBox.BackColor = System.Drawing.Color.Transparent
         Me.HabilitadoCheckBox.Checked = True
         Me.HabilitadoCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.HabilitadoCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.UsuariosBindingSource, "habilitado", True))
+        ' Bound to Checked: Mono's bindings cannot turn the column's Boolean into a CheckState.
+        Me.HabilitadoCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.UsuariosBindingSource, "habilitado", True))
         Me.HabilitadoCheckBox.Location = New System.Drawing.Point(96, 196)
         Me.HabilitadoCheckBox.Name = "HabilitadoCheckBox"
         Me.HabilitadoCheckBox.Size = New System.Drawing.Size(98, 23)
