@@ -99,7 +99,11 @@ Public Class ClientTests
         TestDb.Exec("INSERT INTO plantillas (fecha, texto, tipo, idusuario) VALUES (now(), 'de Ana', 'CUOTAS', (SELECT id FROM usuarios WHERE usuario = 'ana')), (now(), 'de Beto', 'CUOTAS', 0)")
         Dim shown As New List(Of String)
         SignIn("ana", "secreta", Sub(f)
-                                     Dim m As Main = CType(f, Main)
+                                     Dim m As Main = TryCast(f, Main)
+                                     If m Is Nothing Then
+                                         Dialogs.Accept(f)
+                                         Return
+                                     End If
                                      shown.Add(m.gridEnviando.Rows.Count & " enviando")
                                      shown.Add(m.SfDataGrid1.Rows.Count & " hoy")
                                      shown.Add(m.Ds_mensajes.estadoEnviosHoy.Rows(0)("Pendientes") & " pendiente, " & m.Ds_mensajes.estadoEnviosHoy.Rows(0)("Entregados") & " entregado")
