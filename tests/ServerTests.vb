@@ -88,6 +88,7 @@ Public MustInherit Class ServerTest
 
     Public Sub New()
         TestDb.Empty("messages", "messagesIn", "logCargadeDatos")
+        TestDb.Exec("UPDATE config SET valor = '' WHERE nombre LIKE 'EMAIL%'")
         settings.Reset()
         settings.conexion = TestDb.ConnectionString
         settings.Puerto = "COM4"
@@ -104,6 +105,11 @@ Public MustInherit Class ServerTest
         settings.Reset()
         settings.conexion = TestDb.ConnectionString
         settings.Save()
+        Finish()
+    End Sub
+
+    ''' <summary>What a test class stops at its end, after the server is closed.</summary>
+    Protected Overridable Sub Finish()
     End Sub
 
     ''' <summary>Starts the server as a user does: the expiry message is shown and accepted.</summary>

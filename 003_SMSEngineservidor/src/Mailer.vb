@@ -90,6 +90,7 @@ Class Mailer
         Dim state As Object = mail
         ' Returns at once, and failures surface in SendCompleted rather than as exceptions here.
         ' Passing the message as state lets the handler read its subject.
+        AddHandler smtpClient.SendCompleted, AddressOf SmtpClient_OnCompleted
         smtpClient.SendAsync(mail, state)
 
     End Sub
