@@ -31,6 +31,7 @@ Public Class ServerMailTests
     Protected Overrides Sub Finish()
         smtp.Kill()
         smtp.WaitForExit()
+        If IO.Directory.Exists(maildir) Then IO.Directory.Delete(maildir, True)
     End Sub
 
     ''' <summary>The mails the SMTP server has received, whole.</summary>

@@ -106,6 +106,7 @@ Public MustInherit Class ServerTest
         settings.conexion = TestDb.ConnectionString
         settings.Save()
         Finish()
+        If IO.Directory.Exists(modemFolder) Then IO.Directory.Delete(modemFolder, True)
     End Sub
 
     ''' <summary>What a test class stops at its end, after the server is closed.</summary>
