@@ -19,82 +19,41 @@ Partial Public Class ds_mensajes
     End Sub
 
     Public Class messagesDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New(name As String)
-            MyBase.New(name)
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("status", GetType(String))
-            Columns.Add("recepient", GetType(String))
-            Columns.Add("idcarga", GetType(Integer))
-            Columns.Add("type", GetType(String))
-            Columns.Add("scheduled", GetType(Date))
-            Columns.Add("sent", GetType(Date))
-            Columns.Add("received", GetType(Date))
-            Columns.Add("lastupdate", GetType(Date))
-            Columns.Add("result", GetType(String))
-            Columns.Add("body", GetType(String))
-            Columns.Add("referenceid", GetType(String))
-            Columns.Add("channel", GetType(String))
-            Columns.Add("sender", GetType(String))
-            Columns.Add("isalert", GetType(Boolean))
-            Columns.Add("idenvio", GetType(Integer))
-            Columns.Add("codigo", GetType(String))
-            Columns.Add("priority", GetType(Integer))
+            MyBase.New(name, TableColumns.Messages)
         End Sub
     End Class
 
     Public Class messagesInDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("messagesIn")
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("referencia", GetType(String))
-            Columns.Add("fecha", GetType(Date))
-            Columns.Add("tipo", GetType(String))
-            Columns.Add("telefono", GetType(String))
-            Columns.Add("mensaje", GetType(String))
+            MyBase.New("messagesIn", TableColumns.MessagesIn)
         End Sub
     End Class
 
     Public Class EnviosProgramadosDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("EnviosProgramados")
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("fecha", GetType(Date))
-            Columns.Add("descripcion", GetType(String))
-            Columns.Add("idusuario", GetType(Integer))
+            MyBase.New("EnviosProgramados", {"id", GetType(Integer), "fecha", GetType(Date), "descripcion", GetType(String), "idusuario", GetType(Integer)})
         End Sub
     End Class
 
     Public Class logCargadeDatosDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("logCargadeDatos")
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("fecha", GetType(Date))
-            Columns.Add("tipo", GetType(String))
-            Columns.Add("mensajes", GetType(Integer))
-            Columns.Add("enviados", GetType(Integer))
-            Columns.Add("comentarios", GetType(String))
-            Columns.Add("fechaCuotas", GetType(Date))
-            Columns.Add("tiporecordatorio", GetType(Integer))
-            Columns.Add("registros", GetType(Integer))
+            MyBase.New("logCargadeDatos", TableColumns.LogCargadeDatos)
         End Sub
     End Class
 
     ''' <summary>One row per load: its messages counted by status.</summary>
     Public Class estadoEnviosDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New(name As String)
-            MyBase.New(name)
-            Columns.Add("Fecha", GetType(Date))
-            Columns.Add("Id", GetType(Integer))
-            Columns.Add("Tipo", GetType(String))
-            Columns.Add("comentarios", GetType(String))
-            For Each count As String In {"TotalSmsCargados", "Procesados", "Pendientes", "EnCola", "Enviando", "Enviados", "Cancelados", "Entregados", "EntregaConfirmada", "SinEntregarConfirmado"}
-                Columns.Add(count, GetType(Long))
-            Next
+            MyBase.New(name, {"Fecha", GetType(Date), "Id", GetType(Integer), "Tipo", GetType(String), "comentarios", GetType(String),
+                              "TotalSmsCargados", GetType(Long), "Procesados", GetType(Long), "Pendientes", GetType(Long), "EnCola", GetType(Long),
+                              "Enviando", GetType(Long), "Enviados", GetType(Long), "Cancelados", GetType(Long), "Entregados", GetType(Long),
+                              "EntregaConfirmada", GetType(Long), "SinEntregarConfirmado", GetType(Long)})
         End Sub
     End Class
 End Class

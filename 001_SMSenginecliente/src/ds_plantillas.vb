@@ -13,35 +13,23 @@ Partial Public Class ds_plantillas
     End Sub
 
     Public Class plantillasDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New(name As String)
-            MyBase.New(name)
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("fecha", GetType(Date))
-            Columns.Add("texto", GetType(String))
-            Columns.Add("tipo", GetType(String))
-            Columns.Add("idusuario", GetType(Integer))
+            MyBase.New(name, {"id", GetType(Integer), "fecha", GetType(Date), "texto", GetType(String), "tipo", GetType(String), "idusuario", GetType(Integer)})
         End Sub
     End Class
 
     Public Class listasDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("listas")
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("nombre", GetType(String))
-            Columns.Add("tipo", GetType(String))
-            Columns.Add("idusuario", GetType(Integer))
+            MyBase.New("listas", {"id", GetType(Integer), "nombre", GetType(String), "tipo", GetType(String), "idusuario", GetType(Integer)})
         End Sub
     End Class
 
     Public Class lista_numerosDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("lista_numeros")
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("idlista", GetType(Integer))
-            Columns.Add("telefono", GetType(String))
+            MyBase.New("lista_numeros", {"id", GetType(Integer), "idlista", GetType(Integer), "telefono", GetType(String)})
         End Sub
     End Class
 End Class

@@ -17,54 +17,23 @@ Partial Public Class dsreportes
     End Sub
 
     Public Class messagesDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("messages")
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("status", GetType(String))
-            Columns.Add("recepient", GetType(String))
-            Columns.Add("idcarga", GetType(Integer))
-            Columns.Add("type", GetType(String))
-            Columns.Add("scheduled", GetType(Date))
-            Columns.Add("sent", GetType(Date))
-            Columns.Add("received", GetType(Date))
-            Columns.Add("lastupdate", GetType(Date))
-            Columns.Add("result", GetType(String))
-            Columns.Add("body", GetType(String))
-            Columns.Add("referenceid", GetType(String))
-            Columns.Add("channel", GetType(String))
-            Columns.Add("sender", GetType(String))
-            Columns.Add("isalert", GetType(Boolean))
-            Columns.Add("priority", GetType(Integer))
+            MyBase.New("messages", TableColumns.Messages)
         End Sub
     End Class
 
     Public Class messagesInDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("messagesIn")
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("referencia", GetType(String))
-            Columns.Add("fecha", GetType(Date))
-            Columns.Add("tipo", GetType(String))
-            Columns.Add("telefono", GetType(String))
-            Columns.Add("mensaje", GetType(String))
+            MyBase.New("messagesIn", TableColumns.MessagesIn)
         End Sub
     End Class
 
     Public Class logCargadeDatosDataTable
-        Inherits DataTable
+        Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("logCargadeDatos")
-            Columns.Add("id", GetType(Integer))
-            Columns.Add("fecha", GetType(Date))
-            Columns.Add("tipo", GetType(String))
-            Columns.Add("mensajes", GetType(Integer))
-            Columns.Add("enviados", GetType(Integer))
-            Columns.Add("comentarios", GetType(String))
-            Columns.Add("fechaCuotas", GetType(Date))
-            Columns.Add("tiporecordatorio", GetType(Integer))
-            Columns.Add("registros", GetType(Integer))
+            MyBase.New("logCargadeDatos", TableColumns.LogCargadeDatos)
         End Sub
     End Class
 End Class

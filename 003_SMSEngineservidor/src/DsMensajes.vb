@@ -6,14 +6,6 @@
 Partial Public Class DsMensajes
     Inherits DataSet
 
-    ''' <summary>The columns of the table messages, which three tables of this set read.</summary>
-    Private Shared ReadOnly MessageColumns As Object() = {
-        "id", GetType(Integer), "status", GetType(String), "recepient", GetType(String), "idcarga", GetType(Integer),
-        "type", GetType(String), "scheduled", GetType(Date), "sent", GetType(Date), "received", GetType(Date),
-        "lastupdate", GetType(Date), "result", GetType(String), "body", GetType(String), "referenceid", GetType(String),
-        "channel", GetType(String), "sender", GetType(String), "isalert", GetType(Boolean), "idenvio", GetType(Integer),
-        "codigo", GetType(String), "priority", GetType(Integer)}
-
     Public ReadOnly Property messages As New messagesDataTable
     Public ReadOnly Property messagesIn As New messagesInDataTable
     Public ReadOnly Property logCargadeDatos As New logCargadeDatosDataTable
@@ -27,50 +19,24 @@ Partial Public Class DsMensajes
         Tables.AddRange({messages, messagesIn, logCargadeDatos, spTraerCuotas, spCargarMensajes, usuarios, parametros})
     End Sub
 
-    ''' <summary>A table whose rows are of the type TRow, with its columns given as name, type pairs.</summary>
-    Public MustInherit Class TypedTable(Of TRow As DataRow)
-        Inherits TypedTableBase(Of TRow)
-
-        Protected Sub New(name As String, columns As Object())
-            TableName = name
-            For i As Integer = 0 To columns.Length - 1 Step 2
-                Me.Columns.Add(CStr(columns(i)), CType(columns(i + 1), Type))
-            Next
-        End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Rows.Count
-            End Get
-        End Property
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(TRow)
-        End Function
-
-        Protected Overrides Function NewRowFromBuilder(builder As DataRowBuilder) As DataRow
-            Return CType(Activator.CreateInstance(GetType(TRow), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {builder}, Nothing), DataRow)
-        End Function
-    End Class
-
     Public Class messagesDataTable
         Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("messages", MessageColumns)
+            MyBase.New("messages", TableColumns.Messages)
         End Sub
     End Class
 
     Public Class messagesMethodsDataTable
         Inherits TypedTable(Of messagesMethodsRow)
         Public Sub New()
-            MyBase.New("messagesMethods", MessageColumns)
+            MyBase.New("messagesMethods", TableColumns.Messages)
         End Sub
     End Class
 
     Public Class messagesMethods2DataTable
         Inherits TypedTable(Of messagesMethods2Row)
         Public Sub New()
-            MyBase.New("messagesMethods2", MessageColumns)
+            MyBase.New("messagesMethods2", TableColumns.Messages)
         End Sub
     End Class
 
@@ -118,8 +84,7 @@ Partial Public Class DsMensajes
     Public Class messagesInDataTable
         Inherits TypedTable(Of messagesInRow)
         Public Sub New()
-            MyBase.New("messagesIn", {"id", GetType(Integer), "referencia", GetType(String), "fecha", GetType(Date),
-                                      "tipo", GetType(String), "telefono", GetType(String), "mensaje", GetType(String)})
+            MyBase.New("messagesIn", TableColumns.MessagesIn)
         End Sub
     End Class
 
@@ -133,9 +98,7 @@ Partial Public Class DsMensajes
     Public Class logCargadeDatosDataTable
         Inherits TypedTable(Of DataRow)
         Public Sub New()
-            MyBase.New("logCargadeDatos", {"id", GetType(Integer), "fecha", GetType(Date), "tipo", GetType(String),
-                                           "mensajes", GetType(Integer), "enviados", GetType(Integer), "comentarios", GetType(String),
-                                           "fechaCuotas", GetType(Date), "tiporecordatorio", GetType(Integer), "registros", GetType(Integer)})
+            MyBase.New("logCargadeDatos", TableColumns.LogCargadeDatos)
         End Sub
     End Class
 

@@ -74,3 +74,49 @@ Public MustInherit Class TableAdapterManagerBase
     Public Property BackupDataSetBeforeUpdate As Boolean
     Public Property UpdateOrder As UpdateOrderOption
 End Class
+
+''' <summary>A table whose rows are of the type TRow, with its columns given as name, type pairs.</summary>
+Public MustInherit Class TypedTable(Of TRow As DataRow)
+    Inherits TypedTableBase(Of TRow)
+
+    Protected Sub New(name As String, columns As Object())
+        TableName = name
+        For i As Integer = 0 To columns.Length - 1 Step 2
+            Me.Columns.Add(CStr(columns(i)), CType(columns(i + 1), Type))
+        Next
+    End Sub
+
+    Public ReadOnly Property Count As Integer
+        Get
+            Return Rows.Count
+        End Get
+    End Property
+
+    Protected Overrides Function GetRowType() As Type
+        Return GetType(TRow)
+    End Function
+
+    Protected Overrides Function NewRowFromBuilder(builder As DataRowBuilder) As DataRow
+        Return CType(Activator.CreateInstance(GetType(TRow), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {builder}, Nothing), DataRow)
+    End Function
+End Class
+
+''' <summary>The columns of the shared database's tables that the three programs read.</summary>
+Public Module TableColumns
+
+    Public ReadOnly Messages As Object() = {
+        "id", GetType(Integer), "status", GetType(String), "recepient", GetType(String), "idcarga", GetType(Integer),
+        "type", GetType(String), "scheduled", GetType(Date), "sent", GetType(Date), "received", GetType(Date),
+        "lastupdate", GetType(Date), "result", GetType(String), "body", GetType(String), "referenceid", GetType(String),
+        "channel", GetType(String), "sender", GetType(String), "isalert", GetType(Boolean), "idenvio", GetType(Integer),
+        "codigo", GetType(String), "priority", GetType(Integer)}
+
+    Public ReadOnly MessagesIn As Object() = {
+        "id", GetType(Integer), "referencia", GetType(String), "fecha", GetType(Date), "tipo", GetType(String),
+        "telefono", GetType(String), "mensaje", GetType(String)}
+
+    Public ReadOnly LogCargadeDatos As Object() = {
+        "id", GetType(Integer), "fecha", GetType(Date), "tipo", GetType(String), "mensajes", GetType(Integer),
+        "enviados", GetType(Integer), "comentarios", GetType(String), "fechaCuotas", GetType(Date),
+        "tiporecordatorio", GetType(Integer), "registros", GetType(Integer)}
+End Module
