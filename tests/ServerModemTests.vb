@@ -78,6 +78,10 @@ Public Class ServerModemTests
         f.HoraHasta.Value = New TimeSpan(23, 59, 59)
         f.numFrecuenciaCarga.Value = 2
         Raise(f, "numFrecuenciaCarga_ChangeCommited")
+        f.numReintentodeenvio.Value = 2
+        Raise(f, "numReintentodeenvio_ChangeCommitted")
+        f.cantEnCola.Value = 1
+        Raise(f, "cantEnCola_ChangeCommited")
         Dim first As Integer = AddPending("70000001")
         Dim second As Integer = AddPending("70000002")
         Dim tomorrow As Integer = AddPending("70000003", Now.AddDays(1))
@@ -95,7 +99,7 @@ Public Class ServerModemTests
         Assert.Contains("[Id:" & key & "]", String.Join(vbLf, lines))
         Dim gap As Double = CDbl(TestDb.Exec("SELECT EXTRACT(EPOCH FROM MAX(sent) - MIN(sent)) FROM messages WHERE id IN (@p0, @p1)", first, second))
         Assert.InRange(gap, 1.5, 10)
-        Assert.Equal(2, settings.frecuenciaEnvio)
+        Assert.Equal({2, 2, 1}, {settings.frecuenciaEnvio, settings.retry, CInt(settings.CantEnCola)})
         Assert.Equal(2, settings.contadorMensajes)
         Closed(f)
     End Sub
