@@ -176,9 +176,11 @@ Public Class ServerModemTests
         Assert.Equal(CStr(145 - preview.Length - "ZALTENO".Length), f.lbl_caracteresRestantes.Text)
 
         f.txt_NumeroMensajePrueba.Text = "7001-1223"
+        ' The click hands this work to a BackgroundWorker, whose message box Mono would draw on a
+        ' second thread beside the form's; the test does the work on the form's thread.
         Using boxes As New Dialogs
-            Raise(f, "btnEnviarPruebaPlantilla_Click")
-            Assert.True(WaitFor(Function() boxes.Saw("Mensaje de prueba enviado")))
+            Raise(f, "ProcesoEnvioSMSPrueba_DoWork", New ComponentModel.DoWorkEventArgs(Nothing))
+            Assert.True(boxes.Saw("Mensaje de prueba enviado"))
         End Using
         WaitFor(Function() ModemLog().Contains("to 70011223: " & preview))
         Assert.Contains("to 70011223: " & preview, ModemLog())
