@@ -39,50 +39,19 @@ Namespace FontAwesome.Sharp
         Inherits PictureBox
         Implements ISupportInitialize
 
-        Private iconValue As IconChar
-        Private colorValue As Color = Color.Black
-        Private sizeValue As Integer = 32
-
         Public Sub New()
             SizeMode = PictureBoxSizeMode.CenterImage
         End Sub
 
         Public Property IconFont As IconFont
-
         Public Property IconChar As IconChar
-            Get
-                Return iconValue
-            End Get
-            Set(value As IconChar)
-                iconValue = value
-                UpdateImage()
-            End Set
-        End Property
+        Public Property IconColor As Color = Color.Black
+        Public Property IconSize As Integer = 32
 
-        Public Property IconColor As Color
-            Get
-                Return colorValue
-            End Get
-            Set(value As Color)
-                colorValue = value
-                UpdateImage()
-            End Set
-        End Property
-
-        Public Property IconSize As Integer
-            Get
-                Return sizeValue
-            End Get
-            Set(value As Integer)
-                sizeValue = value
-                UpdateImage()
-            End Set
-        End Property
-
-        Private Sub UpdateImage()
-            Dim old = Image
-            Image = Render(iconValue, colorValue, sizeValue)
-            If old IsNot Nothing Then old.Dispose()
+        ''' <summary>The icon is drawn once the designer has set it, when the control is shown.</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            Image = Render(IconChar, IconColor, IconSize)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -95,46 +64,14 @@ Namespace FontAwesome.Sharp
     Public Class IconButton
         Inherits Button
 
-        Private iconValue As IconChar
-        Private colorValue As Color = Color.Black
-        Private sizeValue As Integer = 32
-
         Public Property IconFont As IconFont
-
         Public Property IconChar As IconChar
-            Get
-                Return iconValue
-            End Get
-            Set(value As IconChar)
-                iconValue = value
-                UpdateImage()
-            End Set
-        End Property
+        Public Property IconColor As Color = Color.Black
+        Public Property IconSize As Integer = 32
 
-        Public Property IconColor As Color
-            Get
-                Return colorValue
-            End Get
-            Set(value As Color)
-                colorValue = value
-                UpdateImage()
-            End Set
-        End Property
-
-        Public Property IconSize As Integer
-            Get
-                Return sizeValue
-            End Get
-            Set(value As Integer)
-                sizeValue = value
-                UpdateImage()
-            End Set
-        End Property
-
-        Private Sub UpdateImage()
-            Dim old = Image
-            Image = Render(iconValue, colorValue, sizeValue)
-            If old IsNot Nothing Then old.Dispose()
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            Image = Render(IconChar, IconColor, IconSize)
         End Sub
     End Class
 
