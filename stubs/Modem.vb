@@ -27,6 +27,9 @@ Namespace SimulatedGsmModem
         Friend Const Network As String = "Simulated network"
         ''' <summary>Signal in percent, as a gauge from 0 to 100 shows it.</summary>
         Friend Const Signal As Integer = 80
+        ''' <summary>The time a message takes to go out, and then until the network reports it delivered.</summary>
+        Friend Const TransmitMilliseconds As Integer = 2000
+        Friend Const DeliveryMilliseconds As Integer = 2000
 
         Private Shared ReadOnly gate As New Object()
         Private Shared owner As Object

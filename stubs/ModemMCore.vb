@@ -549,6 +549,7 @@ Namespace mCore
         Private Sub Transmit(item As QueueItem)
             Dim key = item.Key, number = item.Number
             Raise(Sub() RaiseEvent QueueSMSSending(Me, New QueueSMSSendingEventArgs(key, number)))
+            stopSignal.WaitOne(Device.TransmitMilliseconds)
             Dim code = 0, description = ""
             If Not connected Then
                 code = Device.NotConnected : description = "The modem is not connected"
@@ -564,10 +565,15 @@ Namespace mCore
             If code = 0 AndAlso DeliveryReport Then ReportDelivery(key, number)
         End Sub
 
+        ''' <summary>The network reports the delivery a while after the send, without holding the queue.</summary>
         Private Sub ReportDelivery(key As String, number As String)
-            Dim at = Date.Now
-            WriteLog("DELIVERED " & key & " to " & number)
-            Raise(Sub() RaiseEvent NewDeliveryReport(Me, New NewDeliveryReportEventArgs(number, True, at)))
+            ThreadPool.QueueUserWorkItem(
+                Sub(state)
+                    If stopSignal.WaitOne(Device.DeliveryMilliseconds) Then Return
+                    Dim at = Date.Now
+                    WriteLog("DELIVERED " & key & " to " & number)
+                    Raise(Sub() RaiseEvent NewDeliveryReport(Me, New NewDeliveryReportEventArgs(number, True, at)))
+                End Sub)
         End Sub
 
         ''' <summary>Looks in the device folders for messages and calls that a person has put there.</summary>

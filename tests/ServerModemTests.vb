@@ -80,15 +80,25 @@ Public Class ServerModemTests
         Raise(f, "numFrecuenciaCarga_ChangeCommited")
         f.numReintentodeenvio.Value = 2
         Raise(f, "numReintentodeenvio_ChangeCommitted")
-        f.cantEnCola.Value = 1
-        Raise(f, "cantEnCola_ChangeCommited")
-        Dim first As Integer = AddPending("70000001")
-        Dim second As Integer = AddPending("70000002")
-        Dim tomorrow As Integer = AddPending("70000003", Now.AddDays(1))
+        Dim ids As Integer() = Enumerable.Range(1, 5).Select(Function(i) AddPending("7000000" & i)).ToArray()
+        Dim first As Integer = ids(0), second As Integer = ids(1)
+        Dim tomorrow As Integer = AddPending("70000009", Now.AddDays(1))
 
+        ' With the default queue settings, each row is seen sent before its delivery report and
+        ' none is left EN COLA.
+        Dim seen As New Concurrent.ConcurrentDictionary(Of String, Boolean)
+        Dim watcher As Task = Task.Run(Sub()
+                                           Do
+                                               For Each id As Integer In ids
+                                                   seen.TryAdd(id & " " & Status(id), True)
+                                               Next
+                                               Threading.Thread.Sleep(100)
+                                           Loop Until ids.All(Function(id) seen.ContainsKey(id & " ENTREGADO"))
+                                       End Sub)
         Raise(f, "btn_iniciar_Click")
-        Assert.True(WaitFor(Function() Status(first) = "ENTREGADO" AndAlso Status(second) = "ENTREGADO"))
+        Assert.True(WaitFor(Function() watcher.Wait(0), 60))
         Raise(f, "btn_detener_Click")
+        Assert.All(ids, Sub(id) Assert.Contains(id & " ENVIADO", seen.Keys))
         Assert.Equal("PENDIENTE", Status(tomorrow))
 
         Dim lines As String() = f.List_procesando.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
@@ -99,8 +109,10 @@ Public Class ServerModemTests
         Assert.Contains("[Id:" & key & "]", String.Join(vbLf, lines))
         Dim gap As Double = CDbl(TestDb.Exec("SELECT EXTRACT(EPOCH FROM MAX(sent) - MIN(sent)) FROM messages WHERE id IN (@p0, @p1)", first, second))
         Assert.InRange(gap, 1.5, 10)
+        f.cantEnCola.Value = 1
+        Raise(f, "cantEnCola_ChangeCommited")
         Assert.Equal({2, 2, 1}, {settings.frecuenciaEnvio, settings.retry, CInt(settings.CantEnCola)})
-        Assert.Equal(2, settings.contadorMensajes)
+        Assert.Equal(5, settings.contadorMensajes)
         Closed(f)
     End Sub
 
