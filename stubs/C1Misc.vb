@@ -219,7 +219,7 @@ Namespace C1.Win.C1Input
         Inherits TextBox
         Implements ISupportInitialize
 
-        ''' <summary>Raised on every change of the text, just before TextChanged.</summary>
+        ''' <summary>Raised on every change of the text, just after TextChanged.</summary>
         Public Event ValueChanged As EventHandler
 
         Public Property Value As Object
@@ -241,8 +241,8 @@ Namespace C1.Win.C1Input
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
             MyBase.OnTextChanged(e)
+            RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
     End Class
 

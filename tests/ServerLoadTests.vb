@@ -47,7 +47,7 @@ Public Class ServerLoadTests
         Choose(f, "CUOTAS")
         Raise(f, "butCargaManual_Click")
         Assert.True(WaitFor(Function() CInt(TestDb.Exec("SELECT COUNT(*) FROM logCargadeDatos WHERE registros > 0")) = 1))
-        Assert.Equal({"70011223 PENDIENTE MANUAL Sr Ana, cuota 3 por 150.50 Bs-ZALTENO - ZALTENO", "70022334 PENDIENTE MANUAL Sr Carla, cuota 2 por 99.00 Bs-ZALTENO - ZALTENO"}, Texts())
+        Assert.Equal({"70011223 PENDIENTE MANUAL Sr Ana, cuota 3 por 150.50 Bs - ZALTENO", "70022334 PENDIENTE MANUAL Sr Carla, cuota 2 por 99.00 Bs - ZALTENO"}, Texts())
         Dim load As Integer = CInt(TestDb.Exec("SELECT id FROM logCargadeDatos"))
         Assert.Equal("MANUAL 2 3 Tipo de carga:MANUAL Registros:3 SMS:2 " & load, TestDb.Exec("SELECT tipo || ' ' || mensajes || ' ' || registros || ' ' || comentarios || ' ' || (SELECT MAX(idcarga) FROM messages) FROM logCargadeDatos"))
 

@@ -181,9 +181,11 @@ Public Class ServerModemTests
     Public Sub S8_TemplateEditPreviewCopyAndTestSend()
         Dim f As Main = Started()
         Connect(f)
-        f.txt_textoplantailla.Text = "Hola <nombre>, cuota <numerocuota> de <numerodeuda>: <montocuota> <moneda>"
-        Assert.Equal("Hola <nombre>, cuota <numerocuota> de <numerodeuda>: <montocuota> <moneda>-ZALTENO", settings.plantillaMensajeAutomatico)
-        Dim preview As String = "Hola Homero, cuota 33 de 12345: " & 999.99D.ToString() & " Bs-ZALTENO"
+        Dim template As String = "Hola <nombre>, cuota <numerocuota> de <numerodeuda>: <montocuota> <moneda>"
+        f.txt_textoplantailla.Text = template
+        Assert.Equal(template, settings.plantillaMensajeAutomatico)
+        Dim expanded As String = "Hola Homero, cuota 33 de 12345: " & 999.99D.ToString() & " Bs"
+        Dim preview As String = expanded & "-ZALTENO"
         Assert.Equal(preview, f.txtResultadoEjemplo.Text)
         Assert.Equal(CStr(145 - preview.Length - "ZALTENO".Length), f.lbl_caracteresRestantes.Text)
 
@@ -194,8 +196,16 @@ Public Class ServerModemTests
             Raise(f, "ProcesoEnvioSMSPrueba_DoWork", New ComponentModel.DoWorkEventArgs(Nothing))
             Assert.True(boxes.Saw("Mensaje de prueba enviado"))
         End Using
-        WaitFor(Function() ModemLog().Contains("to 70011223: " & preview))
-        Assert.Contains("to 70011223: " & preview, ModemLog())
+        Assert.True(WaitFor(Function() ModemLog().Contains("to 70011223: " & expanded & vbLf)))
+
+        ' Started again, twice, the template is as typed and its preview shows the company once.
+        For Each start As Integer In {1, 2}
+            Closed(f)
+            f = Started()
+            Assert.Equal(template, f.txt_textoplantailla.Text)
+            Assert.Equal(template, settings.plantillaMensajeAutomatico)
+            Assert.Equal(preview, f.txtResultadoEjemplo.Text)
+        Next
 
         Run(f, "link_copiarejemplo_LinkClicked", f, Nothing)
         Assert.Equal(f.txt_textoejemplo.Text, f.txt_textoplantailla.Text)
