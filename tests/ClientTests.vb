@@ -86,10 +86,13 @@ Public Class ClientTests
     End Sub
 
     <Fact>
-    Public Sub C3_UnknownUserWrongPasswordAndMissingModuleEachGetTheirMessage()
+    Public Sub C3_UnknownUserWrongPasswordMissingModuleAndDisabledEachGetTheirMessage()
         Assert.True(SignIn("nadie", "x").Saw("USUARIO NO ESTA REGISTRADO"))
         Assert.True(SignIn("ana", "otra").Saw("Usuario/Contraseña incorrecto"))
         Assert.True(SignIn("beto", "clave").Saw("Su usuario no tiene permisos para acceder a este módulo"))
+        TestDb.Exec("INSERT INTO usuarios (nombre, habilitado, usuario, password, modulos) VALUES ('Ceci', false, 'ceci', 'clave', 'OPERADORES')")
+        Dim boxes As Dialogs = SignIn("ceci", "clave")
+        Assert.Equal({"Login: Usuario/Contraseña incorrecto"}, boxes.Seen)
     End Sub
 
     <Fact>

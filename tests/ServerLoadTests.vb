@@ -98,7 +98,7 @@ Public Class ServerLoadTests
 
     <Fact>
     Public Sub S13_OperatorsAreMadeWithTheirModulesAndSignInToTheClient()
-        TestDb.Exec("INSERT INTO usuarios (nombre, habilitado, usuario, password, modulos) VALUES ('Dario', true, 'dario', 'x', 'REPORTES,')")
+        TestDb.Exec("INSERT INTO usuarios (nombre, habilitado, usuario, password, modulos) VALUES ('Dario', true, 'dario', 'x', 'REPORTES,'), ('Eva', true, 'eva', 'y', 'OPERADORES,WEB,')")
         Dim f As Main = Started()
         Raise(f, "RibbonButton20_Click")
         Assert.Equal(3, f.DsMensajes.parametros.Rows.Count)
@@ -114,12 +114,16 @@ Public Class ServerLoadTests
         f.chklistviewModulos.Items(0).Checked = True
         f.chklistviewModulos.Items(1).Checked = False
         Assert.Equal("OPERADORES,", f.ModulosTextBox.Text)
-        Raise(f, "BtnGuardOperador_Click")
-        Assert.Equal("Carla carla clave OPERADORES, true", TestDb.Exec("SELECT nombre || ' ' || usuario || ' ' || password || ' ' || modulos || ' ' || habilitado FROM usuarios WHERE usuario = 'carla'"))
+        ' Saved three times, as first made and after each change of the name.
+        For Each nombre As String In {"Carla", "Carla B", "Carla C"}
+            f.NombreTextBox.Text = nombre
+            Raise(f, "BtnGuardOperador_Click")
+        Next
+        Assert.Equal("Carla C carla clave OPERADORES, true", TestDb.Exec("SELECT nombre || ' ' || usuario || ' ' || password || ' ' || modulos || ' ' || habilitado FROM usuarios WHERE usuario = 'carla'"))
 
         f.UsuariosBindingSource.Position = 0
         Assert.Equal({False, True, False}, f.chklistviewModulos.Items.Cast(Of ListViewItem)().Select(Function(i) i.Checked))
-        f.UsuariosBindingSource.Position = 1
+        f.UsuariosBindingSource.Position = 2
         Assert.Equal({True, False, False}, f.chklistviewModulos.Items.Cast(Of ListViewItem)().Select(Function(i) i.Checked))
 
         Dim client = SMSengine_cliente.My.MySettings.Default
@@ -138,9 +142,14 @@ Public Class ServerLoadTests
         End Using
         Assert.True(signedIn)
 
-        f.UsuariosBindingSource.Position = 0
+        ' Once Eva is deleted, the operator shown has his own modules checked, and a module ticked is saved for him.
+        f.UsuariosBindingSource.Position = 1
         Raise(f, "BtnElimOperador_Click")
-        Assert.Equal("carla", TestDb.Exec("SELECT string_agg(usuario, ',') FROM usuarios"))
+        Assert.Equal("Carla C", f.NombreTextBox.Text)
+        Assert.Equal({True, False, False}, f.chklistviewModulos.Items.Cast(Of ListViewItem)().Select(Function(i) i.Checked))
+        f.chklistviewModulos.Items(1).Checked = True
+        Raise(f, "BtnGuardOperador_Click")
+        Assert.Equal("dario REPORTES,|carla OPERADORES,REPORTES,", TestDb.Exec("SELECT string_agg(usuario || ' ' || modulos, '|' ORDER BY id) FROM usuarios"))
     End Sub
 
     <Fact>

@@ -9,13 +9,13 @@ Namespace ds_loginTableAdapters
             Return CInt(Scalar("SELECT COUNT(*) FROM usuarios WHERE usuario = @p0", usuario))
         End Function
 
-        ''' <summary>The operator's id, or 0 when the password is wrong.</summary>
+        ''' <summary>The operator's id, or 0 when the password is wrong or the operator is disabled.</summary>
         Public Function login(usuario As String, password As String) As Integer?
-            Return CInt(Scalar("SELECT COALESCE(MAX(id), 0) FROM usuarios WHERE usuario = @p0 AND password = @p1", usuario, password))
+            Return CInt(Scalar("SELECT COALESCE(MAX(id), 0) FROM usuarios WHERE usuario = @p0 AND password = @p1 AND habilitado", usuario, password))
         End Function
 
         Public Function loginWindows(usuario As String) As Integer?
-            Return CInt(Scalar("SELECT COALESCE(MAX(id), 0) FROM usuarios WHERE usuario = @p0", usuario))
+            Return CInt(Scalar("SELECT COALESCE(MAX(id), 0) FROM usuarios WHERE usuario = @p0 AND habilitado", usuario))
         End Function
 
         ''' <summary>The operator's modules, comma-separated.</summary>

@@ -599,6 +599,8 @@ Partial Public Class Main
         Next
         Me.UsuariosBindingSource.EndEdit()
         Me.TableAdapterManager.UpdateAll(Me.DsMensajes)
+        ' The insert gives a new row its id; Mono's id box keeps the temporary one unless it is read again.
+        IdTextBox.DataBindings("Text").ReadValue()
     End Sub
 
     Private Sub BtnNvoOperador_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNvoOperador.Click

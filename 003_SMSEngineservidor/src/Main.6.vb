@@ -398,6 +398,8 @@ Partial Public Class Main
     End Sub
 
     Private Sub UsuariosBindingSource_CurrentItemChanged(sender As Object, e As EventArgs) Handles UsuariosBindingSource.CurrentItemChanged
+        ' As on PositionChanged (after a delete, say), the shown operator's modules are read first.
+        ModulosTextBox.DataBindings("Text").ReadValue()
         separarlista(chklistviewModulos, ModulosTextBox)
     End Sub
 
