@@ -42,7 +42,22 @@ Namespace C1.Win.C1FlexGrid
 
     ''' <summary>A grid row, found by index; it keeps what the program stores in it.</summary>
     Public Class Row
+        Private ReadOnly _grid As C1FlexGrid
+        Private ReadOnly _index As Integer
+
+        Friend Sub New(grid As C1FlexGrid, index As Integer)
+            _grid = grid
+            _index = index
+        End Sub
+
         Public Property UserData As Object
+
+        ''' <summary>False while a column filter hides the row.</summary>
+        Public ReadOnly Property Visible As Boolean
+            Get
+                Return _index < _grid.Rows.Fixed OrElse _grid.DataRows(_index - _grid.Rows.Fixed).Visible
+            End Get
+        End Property
     End Class
 
     ''' <summary>A grid column, found by index; it keeps what the program stores in it.</summary>
@@ -106,7 +121,7 @@ Namespace C1.Win.C1FlexGrid
         Default Public ReadOnly Property Item(index As Integer) As Row
             Get
                 If index < 0 OrElse index >= Count Then Throw New ArgumentOutOfRangeException(NameOf(index))
-                If Not _rows.ContainsKey(index) Then _rows(index) = New Row()
+                If Not _rows.ContainsKey(index) Then _rows(index) = New Row(_grid, index)
                 Return _rows(index)
             End Get
         End Property
@@ -159,7 +174,7 @@ Namespace C1.Win.C1FlexGrid
         Private ReadOnly _filters As New Dictionary(Of String, String)   ' column name -> text its cells must contain
         Private _specs As New Dictionary(Of Integer, Dictionary(Of String, String))
         Private _dataSource As Object
-        Private _cleared, _autoResize, _extendLastCol, _extending As Boolean
+        Private _cleared, _autoResize, _extendLastCol, _extending, _resizeDue As Boolean
         Private _columnInfo, _dataMember As String
         Private _visualStyle As VisualStyle
         Private _lastCol As DataGridViewColumn
@@ -475,7 +490,7 @@ Namespace C1.Win.C1FlexGrid
             DefaultCellStyle.Font = Font
         End Sub
 
-        ' A bound grid that was cleared shows its data again once the data changes.
+        ' A bound grid that was cleared shows its data again once the data changes; see also AutoResize.
         Private Sub Watch(source As Object, start As Boolean)
             Dim list = TryCast(If(TryCast(source, IListSource)?.GetList(), source), IBindingList)
             If list Is Nothing Then Return
@@ -487,6 +502,20 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         Private Sub SourceChanged(sender As Object, e As ListChangedEventArgs)
+            ' Mono reports no binding reset to the grid when its data is refilled, so AutoResize
+            ' fits the columns here: on the grid's own thread once the fill is done, or at once
+            ' while the grid has no window yet.
+            If _autoResize AndAlso e.ListChangedType = ListChangedType.Reset Then
+                If Not IsHandleCreated Then
+                    SizeColumns()
+                ElseIf Not _resizeDue Then
+                    _resizeDue = True
+                    BeginInvoke(New Action(Sub()
+                                               _resizeDue = False
+                                               SizeColumns()
+                                           End Sub))
+                End If
+            End If
             If Not _cleared Then Return
             If IsHandleCreated Then BeginInvoke(New Action(AddressOf Rebind)) Else Rebind()
         End Sub

@@ -75,6 +75,12 @@ Public Class ReportsTests
             Assert.Equal(3, f.gridEnviados.Rows.Count)
             Assert.Equal(5, f.gridRecibidos.Rows.Count)
             Assert.Equal(2, f.gridCargas.Rows.Count)
+
+            ' A longer value, refreshed: its column widens to show it whole.
+            AddMessage(day.AddDays(1), "un mensaje bastante mas largo que los otros")
+            Raise(f, "actualizar1_Click")
+            Assert.Equal(4, f.gridEnviados.Rows.Count)
+            Assert.InRange(TextRenderer.MeasureText("un mensaje bastante mas largo que los otros", f.gridEnviados.Font).Width, 1, f.gridEnviados.Columns("body").Width)
         End Using
     End Sub
 
@@ -128,6 +134,21 @@ Public Class ReportsTests
             Next
             Assert.Equal("*", f.gridEnviados.Rows(120).UserData)
             Assert.Null(f.gridEnviados.Rows(121).UserData)
+
+            ' After a refresh with a longer text, filtered: the PDF holds the rows shown, whole.
+            TestDb.Exec("INSERT INTO messages (status, recepient, type, scheduled, sent, received, lastupdate, result, body) VALUES ('ENTREGADO', '70000001', 'PRUEBA', @p0, @p0, @p0, @p0, 'ENTREGADO: ' || @p0, 'mensaje 1 bastante mas largo que los otros')", thisMonth)
+            Raise(f, "actualizar1_Click")
+            Run(f.gridEnviados, "SetFilter", "body", "mensaje 1")
+            Dim filtered As String = IO.Path.Combine(IO.Path.GetTempPath(), "reporte-filtrado.pdf")
+            IO.File.Delete(filtered)
+            Using New Dialogs(Dialogs.SaveAs(filtered))
+                Raise(f, "pdf1_Click")
+            End Using
+            Dim pdf As New iTextSharp.text.pdf.PdfReader(filtered)
+            Dim content As String = String.Join("", Enumerable.Range(1, pdf.NumberOfPages).Select(Function(p) Text.Encoding.ASCII.GetString(pdf.GetPageContent(p))))
+            Assert.Contains("(mensaje 1 bastante mas largo que los otros)", content)
+            Assert.Contains("(mensaje 129)", content)
+            Assert.DoesNotContain("(mensaje 2)", content)
         End Using
     End Sub
 
