@@ -14,7 +14,7 @@ Public Class ApplicationLogFile
     End Sub
 
     ''' <summary>The day's log file: ApplicationData/&lt;program&gt;/&lt;program&gt;_YYYYMMDD.log.</summary>
-    Public ReadOnly Property FilePath As String
+    Private ReadOnly Property FilePath As String
         Get
             Dim name As String = IO.Path.GetFileNameWithoutExtension(Application.ExecutablePath)
             Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), name)

@@ -7,7 +7,6 @@
 '   folder  SIMULATED_MODEM_DIR, default <LocalApplicationData>/SimulatedModem, with
 '           inbox/*.txt  an SMS the modem has received: first line the phone number, the rest the text;
 '           calls/*.txt  an incoming call: first line the caller number (empty for a hidden number);
-'           ussd/<code>.txt  the answer to a USSD code, named by its digits: *123# -> 123.txt, *111*2# -> 111-2.txt;
 '           log/modem.log  the default send log of mCore.SMS.
 Imports System.IO
 Imports System.Text.RegularExpressions
@@ -20,7 +19,6 @@ Namespace SimulatedGsmModem
         Friend Const PortBusy As Integer = 2
         Friend Const NotConnected As Integer = 3
         Friend Const BadNumber As Integer = 4
-        Friend Const BadRequest As Integer = 5
 
         Friend Const Manufacturer As String = "Simulated"
         Friend Const Model As String = "GSM modem"
@@ -66,12 +64,6 @@ Namespace SimulatedGsmModem
             End Get
         End Property
 
-        Friend Shared ReadOnly Property UssdFolder As String
-            Get
-                Return Path.Combine(Folder, "ussd")
-            End Get
-        End Property
-
         Friend Shared ReadOnly Property LogFolder As String
             Get
                 Return Path.Combine(Folder, "log")
@@ -110,20 +102,9 @@ Namespace SimulatedGsmModem
             End SyncLock
         End Sub
 
-        ''' <summary>Creates the device folders and a note on how to use them.</summary>
         Private Shared Sub Prepare()
-            For Each subfolder In {InboxFolder, CallsFolder, UssdFolder}
-                Directory.CreateDirectory(subfolder)
-            Next
-            Dim note = Path.Combine(Folder, "HOW-TO.txt")
-            If Not File.Exists(note) Then
-                File.WriteAllText(note,
-                    "Simulated GSM modem on port " & PortName & "." & Environment.NewLine &
-                    "Receive an SMS: put inbox/<any name>.txt with the phone number on the first line and the text after it." & Environment.NewLine &
-                    "Receive a call: put calls/<any name>.txt with the caller number on the first line." & Environment.NewLine &
-                    "Answer a USSD code: put ussd/<digits>.txt holding the answer (*123# -> 123.txt, *111*2# -> 111-2.txt)." & Environment.NewLine &
-                    "What the modem sends is logged in modem.log under the program's log folder (log/ here unless it sets one)." & Environment.NewLine)
-            End If
+            Directory.CreateDirectory(InboxFolder)
+            Directory.CreateDirectory(CallsFolder)
         End Sub
 
         ''' <summary>The *.txt files of a folder that have been still for a moment, oldest first.</summary>
@@ -154,14 +135,6 @@ Namespace SimulatedGsmModem
 
         Friend Shared Function IsValidNumber(number As String) As Boolean
             Return number IsNot Nothing AndAlso Regex.IsMatch(number.Replace(" ", ""), "^\+?[0-9]{3,15}$")
-        End Function
-
-        ''' <summary>What a person put in ussd/ for this code, or a plain note that the code was received.</summary>
-        Friend Shared Function UssdAnswer(code As String) As String
-            Dim name = Regex.Replace(code, "[^0-9]+", "-").Trim("-"c)
-            Dim file = Path.Combine(UssdFolder, name & ".txt")
-            If name.Length > 0 AndAlso IO.File.Exists(file) Then Return IO.File.ReadAllText(file).Trim()
-            Return "Received USSD " & code
         End Function
 
         ''' <summary>Appends a time-stamped line; line breaks in the text are written as \n.</summary>

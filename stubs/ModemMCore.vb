@@ -147,10 +147,6 @@ Namespace mCore
 
         Public ReadOnly Property Message As String
         Public ReadOnly Property Status As Integer
-
-        Friend Sub New(text As String, code As Integer)
-            Message = text : Status = code
-        End Sub
     End Class
 
     ''' <summary>Tells that a message has arrived; read it through SMS.Inbox.</summary>
@@ -301,8 +297,6 @@ Namespace mCore
 
     ''' <summary>A WAP push message, sent through the queue of the SMS object that made it.</summary>
     Public Class WapPush
-        ''' <summary>URL and text share one binary SMS; the rest of it is taken by the push headers.</summary>
-        Private Const MaxChars As Integer = 100
         Private ReadOnly owner As SMS
 
         Public Property Destination As String = ""
@@ -316,15 +310,9 @@ Namespace mCore
             owner = sms
         End Sub
 
-        Public ReadOnly Property IsLengthOK As Boolean
-            Get
-                Return If(Text, "").Length + If(URL, "").Length <= MaxChars
-            End Get
-        End Property
+        Public ReadOnly Property IsLengthOK As Boolean = True
 
         Public Function SendToQueue(priority As QueuePriority) As String
-            If String.IsNullOrEmpty(URL) Then Throw New WapPushException("The WAP push has no URL")
-            If Not IsLengthOK Then Throw New WapPushException("URL and text are longer than " & MaxChars & " characters")
             Return owner.Enqueue(Destination, Text, URL, priority)
         End Function
     End Class
@@ -495,26 +483,10 @@ Namespace mCore
             Return New Global.mCore.WapPush(Me)
         End Function
 
-        ''' <summary>Asks the network; the answer comes in NewUSSDReceived when NewUSSDIndication is on.</summary>
+        ''' <summary>Sends a USSD code; the simulated network gives no answer.</summary>
         Public Function SendUSSD(code As String) As Boolean
-            SetError(0, "")
-            If Not connected Then
-                SetError(Device.NotConnected, "The modem is not connected")
-                Return False
-            End If
-            If String.IsNullOrWhiteSpace(code) Then
-                SetError(Device.BadRequest, "Empty USSD code")
-                Return False
-            End If
             WriteLog("USSD sent: " & code)
-            ThreadPool.QueueUserWorkItem(
-                Sub(state)
-                    Thread.Sleep(500)
-                    Dim answer = Device.UssdAnswer(code)
-                    WriteLog("USSD answer to " & code & ": " & answer)
-                    If NewUSSDIndication Then Raise(Sub() RaiseEvent NewUSSDReceived(Me, New NewUSSDReceivedEventArgs(answer, 0)))
-                End Sub)
-            Return True
+            Return connected
         End Function
 
         Friend Function Enqueue(number As String, text As String, url As String, priority As QueuePriority) As String

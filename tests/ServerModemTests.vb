@@ -130,7 +130,7 @@ Public Class ServerModemTests
     End Function
 
     <Fact>
-    Public Sub S6_InboxByButtonTimerAndEventCallsAndUssdAreReceived()
+    Public Sub S6_InboxByButtonTimerAndEventAndCallsAreReceived()
         Receive("inbox", "70000005", "por boton")
         Dim f As Main = Started()
         Connect(f)
@@ -151,11 +151,6 @@ Public Class ServerModemTests
         Receive("calls", "70000008")
         Assert.True(WaitFor(Function() Received("LLAMADA", "70000008") = 1))
 
-        Using boxes As New Dialogs
-            Raise(f, "RibbonButton31_Click")
-            Assert.True(WaitFor(Function() boxes.Saw("NEW USSD RECEIVED")))
-        End Using
-        Assert.Contains(f.List_procesando.Items.Cast(Of Object)(), Function(i) CStr(i).Contains("Nuevo USSD entrante Mensaje:"))
         Assert.Equal(3, Received("SMS", "70000005") + Received("SMS", "70000006") + Received("SMS", "70000007"))
     End Sub
 

@@ -75,7 +75,7 @@ Partial Public Class Main
     ''' untouched, so each set can be used on its own thread.
     ''' </summary>
     Dim daMensajes1 As New DsMensajesTableAdapters.messagesMethodsTableAdapter
-    Dim dtMensajes1 As New DsMensajes.messagesMethodsDataTable
+    Dim dtMensajes1 As DsMensajes.messagesMethodsDataTable
     Dim drMensajes1 As DsMensajes.messagesMethodsRow
 
     Dim daMensajesEnvios As New DsMensajesTableAdapters.messagesMethods1TableAdapter
@@ -90,7 +90,7 @@ Partial Public Class Main
     ''' dtmensajesin does not change the bound MessagesInBindingSource data.
     ''' </summary>
     Dim damensajesin As New DsMensajesTableAdapters.messagesInTableAdapter
-    Dim dtmensajesin As New DsMensajes.messagesInDataTable
+    Dim dtmensajesin As DsMensajes.messagesInDataTable
     Dim drmensajesin As DsMensajes.messagesInRow
 
     Dim daCargarCuotas As New DsMensajesTableAdapters.spTraerCuotasTableAdapter
@@ -103,12 +103,12 @@ Partial Public Class Main
     Dim drCargarMensajes As DsMensajes.spCargarMensajesRow
 
     Dim daConfig As New DsMensajesTableAdapters.configTableAdapter
-    Dim dtConfig As New DsMensajes.configDataTable
+    Dim dtConfig As DsMensajes.configDataTable
     Dim drConfig As DsMensajes.configRow
 
     Dim daLogcargas As New DsMensajesTableAdapters.logCargadeDatosTableAdapter
 
-    Dim daCargaHoy As New DsMensajesTableAdapters.logCargadeDatos1TableAdapter
+    Dim daCargaHoy As DsMensajesTableAdapters.logCargadeDatos1TableAdapter
 
 
     ''' <summary>
