@@ -102,6 +102,7 @@ Namespace SimulatedGsmModem
             End SyncLock
         End Sub
 
+        ''' <summary>Creates the device folders.</summary>
         Private Shared Sub Prepare()
             Directory.CreateDirectory(InboxFolder)
             Directory.CreateDirectory(CallsFolder)
