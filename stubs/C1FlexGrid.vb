@@ -516,8 +516,22 @@ Namespace C1.Win.C1FlexGrid
                                            End Sub))
                 End If
             End If
+            ' Mono's grid adds a row of a DataView again when the new row's edit is committed; the
+            ' grid then shows its data afresh, with each row once.
+            If e.ListChangedType = ListChangedType.ItemAdded AndAlso IsHandleCreated Then
+                BeginInvoke(New Action(Sub() Reshow(CType(sender, IList))))
+            End If
             If Not _cleared Then Return
             If IsHandleCreated Then BeginInvoke(New Action(AddressOf Rebind)) Else Rebind()
+        End Sub
+
+        Private Sub Reshow(list As IList)
+            If _cleared OrElse MyBase.Rows.Count <= list.Count Then Return
+            _rows.Reset()
+            _cleared = True
+            _dataMember = DataMember
+            MyBase.DataSource = Nothing
+            Rebind()
         End Sub
 
         Private Sub Rebind()

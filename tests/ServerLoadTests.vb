@@ -119,6 +119,8 @@ Public Class ServerLoadTests
             f.NombreTextBox.Text = nombre
             Raise(f, "BtnGuardOperador_Click")
         Next
+        Application.DoEvents()
+        Assert.Equal(3, f.C1FlexGrid4.Rows.Count - f.C1FlexGrid4.Rows.Fixed)
         Assert.Equal("Carla C carla clave OPERADORES, true", TestDb.Exec("SELECT nombre || ' ' || usuario || ' ' || password || ' ' || modulos || ' ' || habilitado FROM usuarios WHERE usuario = 'carla'"))
 
         f.UsuariosBindingSource.Position = 0
