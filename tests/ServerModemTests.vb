@@ -141,8 +141,11 @@ Public Class ServerModemTests
         f.DesconectarModem()
         Receive("inbox", "70000006", "por timer")
         Connect(f)
+        Dim offThread As Boolean
+        AddHandler f.DsMensajes.messagesIn.TableCleared, Sub() offThread = offThread OrElse f.InvokeRequired
         Raise(f, "TimerSMSEntrada_Tick")
-        Assert.True(WaitFor(Function() Received("SMS", "70000006") = 1))
+        Assert.True(WaitFor(Function() Received("SMS", "70000006") = 1 AndAlso f.DsMensajes.messagesIn.Rows.Count = 2))
+        Assert.False(offThread)
 
         Receive("inbox", "70000007", "por evento", "en dos lineas")
         Assert.True(WaitFor(Function() Received("SMS", "70000007") = 1))
@@ -273,20 +276,31 @@ Public Class ServerModemTests
     End Sub
 
     <Fact>
-    Public Sub S12_CounterNotifiesAndPausesAtItsCountsAndResets()
+    Public Sub S12_CounterNotifiesAndPausesWhileSendingAndResets()
         Dim f As Main = Started()
+        Connect(f)
+        f.HoraDesde.Value = TimeSpan.Zero
+        f.HoraHasta.Value = New TimeSpan(23, 59, 59)
         f.txtNotificarNrodeCel.Text = "70000009"
         f.chkNotificarContador.Checked = True
-        f.NumNotificarcuandollegueA.Value = 3
+        f.NumNotificarcuandollegueA.Value = 2
         f.checkPausarEnvio.Checked = True
         f.NumPausarCuandoLlegueA.Value = 4
-        Run(f, "EjecutarProcesoEnviarMensajes")
-        f.txtContadorMensajes.Text = "3"
-        Assert.Equal("PENDIENTE NOTIFICACION 70000009 Notificacion de contador: Contador actual 3", TestDb.Exec("SELECT status || ' ' || type || ' ' || recepient || ' ' || body FROM messages"))
-        Assert.False(f.btnIniciar.Enabled)
-        f.txtContadorMensajes.Text = "4"
-        Assert.True(f.btnIniciar.Enabled)
-        Assert.Equal(1, CInt(TestDb.Exec("SELECT COUNT(*) FROM messages WHERE body = 'El envío se ha pausado: contador actual4'")))
+        For i As Integer = 1 To 6
+            AddPending("7000000" & i)
+        Next
+        ' The grids read their tables on the form's thread, so the refills that the notice and
+        ' the pause ask for from the sending worker must happen there.
+        Dim offThread As Boolean
+        AddHandler f.DsMensajes.messages.TableCleared, Sub() offThread = offThread OrElse f.InvokeRequired
+        Raise(f, "btn_iniciar_Click")
+        Assert.True(WaitFor(Function() f.btnIniciar.Enabled AndAlso Not f.ProcesoEnviandoSMS.IsBusy, 60))
+        Assert.False(offThread)
+        Assert.Equal("4", f.txtContadorMensajes.Text)
+        Assert.Equal("Notificacion de contador: Contador actual 2|El envío se ha pausado: contador actual4",
+                     TestDb.Exec("SELECT string_agg(body, '|' ORDER BY id) FROM messages WHERE type = 'NOTIFICACION' AND recepient = '70000009'"))
+        Assert.Equal(8, f.DsMensajes.messages.Rows.Count)
+
         Raise(f, "ReiniciarContador_Click")
         Assert.Equal("0", f.txtContadorMensajes.Text)
         settings.Reload()

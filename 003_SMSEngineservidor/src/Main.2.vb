@@ -225,6 +225,12 @@ Partial Public Class Main
     ''' When Cargar is False, the three flex grids are cleared instead of reloaded.
     ''' </summary>
     Public Sub ActualizarGrid(Cargar As Boolean)
+        ' A worker (the sending, the timer's refresh) hands the refill to the form's thread,
+        ' where the grids read these tables.
+        If InvokeRequired Then
+            Invoke(New Action(Of Boolean)(AddressOf ActualizarGrid), Cargar)
+            Return
+        End If
         If Cargar Then
 
             Try

@@ -350,8 +350,9 @@ Partial Public Class Main
                     End Try
                 End If
             End If
-            ' The incoming grid is reloaded even when the modem is not connected.
-            damensajesin.FillByRangoFechas(DsMensajes.messagesIn, dateDesde.Value, dateHasta.Value)
+            ' The incoming grid is reloaded even when the modem is not connected, on the form's
+            ' thread, where the grid reads the table.
+            Invoke(New MethodInvoker(Sub() damensajesin.FillByRangoFechas(DsMensajes.messagesIn, dateDesde.Value, dateHasta.Value)))
         Catch ex As GeneralException
             List_procesando.Items.Add("Error:ProcesoNotificarSMSEntrada" & ex.Message)
             log.WriteErrorToLog("Error:ProcesoNotificarSMSEntrada:" & ex.Message)
