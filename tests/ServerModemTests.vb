@@ -80,12 +80,17 @@ Public Class ServerModemTests
         Raise(f, "numFrecuenciaCarga_ChangeCommited")
         f.numReintentodeenvio.Value = 2
         Raise(f, "numReintentodeenvio_ChangeCommitted")
-        Dim ids As Integer() = Enumerable.Range(1, 5).Select(Function(i) AddPending("7000000" & i)).ToArray()
+        f.cantEnCola.Value = 1
+        Raise(f, "cantEnCola_ChangeCommited")
+        f.pausarCola.Value = 14
+        Raise(f, "pausarCola_ValueChanged")
+        Dim ids As Integer() = Enumerable.Range(1, 3).Select(Function(i) AddPending("7000000" & i)).ToArray()
         Dim first As Integer = ids(0), second As Integer = ids(1)
         Dim tomorrow As Integer = AddPending("70000009", Now.AddDays(1))
 
-        ' With the default queue settings, each row is seen sent before its delivery report and
-        ' none is left EN COLA.
+        ' With one message let wait in the modem's queue and a pause longer than the messages
+        ' ahead take to be sent and delivered, each row is seen sent before its delivery report
+        ' and none is left EN COLA.
         Dim seen As New Concurrent.ConcurrentDictionary(Of String, Boolean)
         Dim watcher As Task = Task.Run(Sub()
                                            Do
@@ -109,10 +114,8 @@ Public Class ServerModemTests
         Assert.Contains("[Id:" & key & "]", String.Join(vbLf, lines))
         Dim gap As Double = CDbl(TestDb.Exec("SELECT EXTRACT(EPOCH FROM MAX(sent) - MIN(sent)) FROM messages WHERE id IN (@p0, @p1)", first, second))
         Assert.InRange(gap, 1.5, 10)
-        f.cantEnCola.Value = 1
-        Raise(f, "cantEnCola_ChangeCommited")
-        Assert.Equal({2, 2, 1}, {settings.frecuenciaEnvio, settings.retry, CInt(settings.CantEnCola)})
-        Assert.Equal(5, settings.contadorMensajes)
+        Assert.Equal({2, 2, 1, 14}, {settings.frecuenciaEnvio, settings.retry, CInt(settings.CantEnCola), CInt(settings.PausarCola)})
+        Assert.Equal(3, settings.contadorMensajes)
         Closed(f)
     End Sub
 

@@ -184,14 +184,15 @@ Partial Public Class Main
             Select Case LibModem
                 Case "LIB1"
                     objetoSMS1.DeliveryReport = True 'Enable the needed features
-                    xstring = objetoSMS1.SendSMSToQueue(Ptelefono, Pmensaje, prioridad)
-
-                    ' This blocks the calling thread until the modem queue holds CantEnCola
-                    ' messages or fewer, checking every PausarCola seconds. If the queue never
-                    ' drains, the call never returns.
-                    While objetoSMS1.Queue.Count() > My.Settings.CantEnCola
+                    ' This blocks the calling thread until the modem queue has room for this
+                    ' message (it then holds CantEnCola messages or fewer), checking every
+                    ' PausarCola seconds. If the queue never drains, the call never returns. The
+                    ' wait comes before the message is queued, so the caller stores its key before
+                    ' the modem can report on it.
+                    While objetoSMS1.Queue.Count() >= My.Settings.CantEnCola
                         Threading.Thread.Sleep(My.Settings.PausarCola * 1000)
                     End While
+                    xstring = objetoSMS1.SendSMSToQueue(Ptelefono, Pmensaje, prioridad)
                 Case "LIB3"
                     objetoSMS3.SendMessage(Pmensaje, Ptelefono, True, False)
             End Select
