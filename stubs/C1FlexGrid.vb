@@ -174,7 +174,7 @@ Namespace C1.Win.C1FlexGrid
         Private ReadOnly _filters As New Dictionary(Of String, String)   ' column name -> text its cells must contain
         Private _specs As New Dictionary(Of Integer, Dictionary(Of String, String))
         Private _dataSource As Object
-        Private _cleared, _autoResize, _extendLastCol, _extending, _resizeDue As Boolean
+        Private _cleared, _autoResize, _extendLastCol, _extending, _refitDue, _hiding As Boolean
         Private _columnInfo, _dataMember As String
         Private _visualStyle As VisualStyle
         Private _lastCol As DataGridViewColumn
@@ -480,6 +480,15 @@ Namespace C1.Win.C1FlexGrid
             ExtendLastColumn()
         End Sub
 
+        Public Overrides Property BindingContext As BindingContext
+            Get
+                Return If(_hiding, Nothing, MyBase.BindingContext)
+            End Get
+            Set(value As BindingContext)
+                MyBase.BindingContext = value
+            End Set
+        End Property
+
         Protected Overrides Sub OnForeColorChanged(e As EventArgs)
             MyBase.OnForeColorChanged(e)
             DefaultCellStyle.ForeColor = ForeColor
@@ -503,17 +512,14 @@ Namespace C1.Win.C1FlexGrid
 
         Private Sub SourceChanged(sender As Object, e As ListChangedEventArgs)
             ' Mono reports no binding reset to the grid when its data is refilled, so AutoResize
-            ' fits the columns here: on the grid's own thread once the fill is done, or at once
-            ' while the grid has no window yet.
-            If _autoResize AndAlso e.ListChangedType = ListChangedType.Reset Then
+            ' fits the columns and the column filters apply again here: on the grid's own thread
+            ' once the fill is done, or at once while the grid has no window yet.
+            If e.ListChangedType = ListChangedType.Reset AndAlso (_autoResize OrElse _filters.Count > 0) Then
                 If Not IsHandleCreated Then
-                    SizeColumns()
-                ElseIf Not _resizeDue Then
-                    _resizeDue = True
-                    BeginInvoke(New Action(Sub()
-                                               _resizeDue = False
-                                               SizeColumns()
-                                           End Sub))
+                    Refit()
+                ElseIf Not _refitDue Then
+                    _refitDue = True
+                    BeginInvoke(New Action(AddressOf Refit))
                 End If
             End If
             ' Mono's grid adds a row of a DataView again when the new row's edit is committed; the
@@ -523,6 +529,12 @@ Namespace C1.Win.C1FlexGrid
             End If
             If Not _cleared Then Return
             If IsHandleCreated Then BeginInvoke(New Action(AddressOf Rebind)) Else Rebind()
+        End Sub
+
+        Private Sub Refit()
+            _refitDue = False
+            If _autoResize Then SizeColumns()
+            If _filters.Count > 0 Then ApplyFilter()
         End Sub
 
         Private Sub Reshow(list As IList)
@@ -631,15 +643,18 @@ Namespace C1.Win.C1FlexGrid
             For Each r As DataGridViewRow In MyBase.Rows
                 If keep(r.Index) AndAlso Not r.Visible Then r.Visible = True
             Next
-            For Each r As DataGridViewRow In MyBase.Rows
-                If keep(r.Index) OrElse Not r.Visible Then Continue For
-                If r.Index = CurrentCellAddress.Y Then CurrentCell = FirstKeptCell(keep)
-                Try
-                    r.Visible = False
-                Catch ex As InvalidOperationException
-                    ' The row at the binding position cannot be hidden; when no row matches, it stays in view.
-                End Try
-            Next
+            If CurrentCellAddress.Y >= 0 AndAlso Not keep(CurrentCellAddress.Y) Then CurrentCell = FirstKeptCell(keep)
+            ' Mono's grid refuses to hide the row at the binding position, which it finds through
+            ' BindingContext; while that gives none, the row hides, so a filter that matches no row
+            ' leaves none in view.
+            _hiding = True
+            Try
+                For Each r As DataGridViewRow In MyBase.Rows
+                    If Not keep(r.Index) AndAlso r.Visible Then r.Visible = False
+                Next
+            Finally
+                _hiding = False
+            End Try
             MarkFilteredHeaders()
         End Sub
 

@@ -84,25 +84,42 @@ Public Class ReportsTests
         End Using
     End Sub
 
+    ''' <summary>Exports a tab to .xls as a user does and reads the sheet back.</summary>
+    Private Shared Function ExportedSheet(f As Main, handler As String) As HSSFSheet
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "reporte-" & handler & ".xls")
+        IO.File.Delete(path)
+        Using New Dialogs(Dialogs.SaveAs(path))
+            Raise(f, handler)
+        End Using
+        Using stream = IO.File.OpenRead(path)
+            Return CType(New HSSFWorkbook(stream).GetSheetAt(0), HSSFSheet)
+        End Using
+    End Function
+
     <Fact>
-    Public Sub R3_EachTabExportsToExcelWithItsHeader()
+    Public Sub R3_EachTabExportsToExcelWithItsHeaderAndTheFilteredRows()
         AddMessage(Now, "texto enviado")
         AddReceived(Now)
         AddLoad(Now)
         Using f = Shown(New Main)
             For Each export In {("xls1_Click", "body", "texto enviado"), ("xls2_Click", "telefono", "70000002"), ("xls3_Click", "tipo", "MANUAL")}
-                Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "reporte-" & export.Item1 & ".xls")
-                IO.File.Delete(path)
-                Using New Dialogs(Dialogs.SaveAs(path))
-                    Raise(f, export.Item1)
-                End Using
-                Using stream = IO.File.OpenRead(path)
-                    Dim sheet = New HSSFWorkbook(stream).GetSheetAt(0)
-                    Assert.Equal(1, sheet.LastRowNum)
-                    Dim header = sheet.GetRow(0).Cells.Select(Function(c) c.StringCellValue).ToList()
-                    Dim column As Integer = header.IndexOf(export.Item2)
-                    Assert.Equal(export.Item3, sheet.GetRow(1).GetCell(column).ToString())
-                End Using
+                Dim sheet = ExportedSheet(f, export.Item1)
+                Assert.Equal(1, sheet.LastRowNum)
+                Dim header = sheet.GetRow(0).Cells.Select(Function(c) c.StringCellValue).ToList()
+                Dim column As Integer = header.IndexOf(export.Item2)
+                Assert.Equal(export.Item3, sheet.GetRow(1).GetCell(column).ToString())
+            Next
+
+            ' A column filter holds through a refresh; one that matches no row leaves none, and the
+            ' next one shows just its rows.
+            AddMessage(Now, "otro texto")
+            Run(f.gridEnviados, "SetFilter", "body", "enviado")
+            Raise(f, "actualizar1_Click")
+            For Each expected In {("", {"texto enviado"}), ("NADA", New String() {}), ("otro", {"otro texto"})}
+                If expected.Item1 <> "" Then Run(f.gridEnviados, "SetFilter", "body", expected.Item1)
+                Dim sheet = ExportedSheet(f, "xls1_Click")
+                Dim column As Integer = sheet.GetRow(0).Cells.Select(Function(c) c.StringCellValue).ToList().IndexOf("body")
+                Assert.Equal(expected.Item2, Enumerable.Range(1, sheet.LastRowNum).Select(Function(r) sheet.GetRow(r).GetCell(column).ToString()))
             Next
         End Using
     End Sub
