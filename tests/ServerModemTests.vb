@@ -88,9 +88,9 @@ Public Class ServerModemTests
         Dim first As Integer = ids(0), second As Integer = ids(1)
         Dim tomorrow As Integer = AddPending("70000009", Now.AddDays(1))
 
-        ' With one message let wait in the modem's queue and a pause longer than the messages
-        ' ahead take to be sent and delivered, each row is seen sent before its delivery report
-        ' and none is left EN COLA.
+        ' With room for one waiting message in the modem's queue and a pause longer than the
+        ' messages ahead take to be sent and delivered, each row is seen sent before its delivery
+        ' report and none is left EN COLA.
         Dim seen As New Concurrent.ConcurrentDictionary(Of String, Boolean)
         Dim watcher As Task = Task.Run(Sub()
                                            Do
