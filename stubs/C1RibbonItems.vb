@@ -457,6 +457,7 @@ Namespace C1.Win.C1Ribbon
         Public Sub New()
             MyBase.New(New NumericUpDown())
             AddHandler Box.ValueChanged, AddressOf BoxValueChanged
+            AddHandler Box.MouseDown, AddressOf KeepClickInText
             Mark()
             Fit()
         End Sub
@@ -523,6 +524,18 @@ Namespace C1.Win.C1Ribbon
         Private Sub BoxValueChanged(sender As Object, e As EventArgs)
             If CanRaise() Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
             If Not _fromCode Then Commit(False)
+        End Sub
+
+        ''' <summary>
+        ''' Runs before Mono's text box places the caret. A click at the right edge of a one-digit text that was set as a
+        ''' whole puts that caret past the text, and the next key throws; a digit added and taken away again prevents it.
+        ''' </summary>
+        Private Sub KeepClickInText(sender As Object, e As MouseEventArgs)
+            Dim text = Box.Controls.OfType(Of TextBox)().First()
+            If text.TextLength <> 1 Then Return
+            text.AppendText("0")
+            text.Select(1, 1)
+            text.SelectedText = ""
         End Sub
 
         Protected Overrides Sub Accept()
