@@ -451,6 +451,7 @@ Namespace C1.Win.C1Ribbon
         Inherits RibbonEditItem
 
         Private _fromCode As Boolean
+        Private _valueChanging As Boolean
 
         Public Event ValueChanged As EventHandler
 
@@ -502,9 +503,10 @@ Namespace C1.Win.C1Ribbon
             End Set
         End Property
 
-        ''' <summary>Setting a number sets Value; other text is only shown.</summary>
+        ''' <summary>Setting a number sets Value; other text is only shown. While the value changes, the new value's text.</summary>
         Public Overrides Property Text As String
             Get
+                If _valueChanging Then Return Box.Value.ToString()
                 Return Box.Text
             End Get
             Set(value As String)
@@ -520,10 +522,18 @@ Namespace C1.Win.C1Ribbon
             Return Math.Max(Box.Minimum, Math.Min(Box.Maximum, value))
         End Function
 
-        ''' <summary>A change the user makes with the spinner or by a typed number is a commit.</summary>
+        ''' <summary>
+        ''' A change the user makes with the spinner or by a typed number is a commit. Mono shows the new value's text
+        ''' only after ValueChanged, so Text gives it until then.
+        ''' </summary>
         Private Sub BoxValueChanged(sender As Object, e As EventArgs)
-            If CanRaise() Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
-            If Not _fromCode Then Commit(False)
+            _valueChanging = True
+            Try
+                If CanRaise() Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
+                If Not _fromCode Then Commit(False)
+            Finally
+                _valueChanging = False
+            End Try
         End Sub
 
         ''' <summary>
