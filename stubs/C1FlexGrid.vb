@@ -604,7 +604,9 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         ' Column filters: a row stays visible when each filtered column's shown text contains the filter text.
-        ' One menu per grid serves every column: a caption, a text box (Enter applies it) and commands.
+        ' One menu per grid serves every column: a caption, a text box (Enter clicks Filtrar) and commands.
+        ' Mono hands the keyboard back only when a click closes the menu, not on Close, and leaves the focus in the
+        ' hidden text box: once closed, the grid takes the focus.
         Private Sub ShowFilterMenu(column As DataGridViewColumn)
             If _filterMenu Is Nothing Then
                 _filterMenu = New ContextMenuStrip()
@@ -614,12 +616,12 @@ Namespace C1.Win.C1FlexGrid
                 _filterMenu.Items.Add("Filtrar", Nothing, Sub() SetFilter(_filterColumn, _filterBox.Text))
                 _filterMenu.Items.Add("Quitar filtro de la columna", Nothing, Sub() SetFilter(_filterColumn, ""))
                 _filterMenu.Items.Add("Quitar todos los filtros", Nothing, Sub() ClearFilter())
+                AddHandler _filterMenu.Closed, Sub() Focus()
                 AddHandler _filterBox.KeyDown,
                     Sub(sender As Object, e As KeyEventArgs)
                         If e.KeyCode <> Keys.Enter Then Return
                         e.SuppressKeyPress = True
-                        _filterMenu.Close()
-                        SetFilter(_filterColumn, _filterBox.Text)
+                        _filterMenu.Items(2).PerformClick()
                     End Sub
             End If
             Dim current As String = Nothing
@@ -629,6 +631,12 @@ Namespace C1.Win.C1FlexGrid
             _filterBox.Text = current
             _filterMenu.Show(Me, PointToClient(Cursor.Position))
             _filterBox.Focus()
+        End Sub
+
+        ''' <summary>The menu goes with the grid; left to Mono's finalizer at exit, its text box can throw.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso _filterMenu IsNot Nothing Then _filterMenu.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
 
         Private Sub SetFilter(columnName As String, text As String)
