@@ -352,8 +352,12 @@ Partial Public Class Main
                 End If
             End If
             ' The incoming grid is reloaded even when the modem is not connected, on the form's
-            ' thread, where the grid reads the table.
-            Invoke(New MethodInvoker(Sub() damensajesin.FillByRangoFechas(DsMensajes.messagesIn, dateDesde.Value, dateHasta.Value)))
+            ' thread, where the grid reads the table. An error of the fill reaches the catch blocks as itself.
+            Try
+                Invoke(New MethodInvoker(Sub() damensajesin.FillByRangoFechas(DsMensajes.messagesIn, dateDesde.Value, dateHasta.Value)))
+            Catch ex As Reflection.TargetInvocationException
+                Throw ex.InnerException
+            End Try
         Catch ex As GeneralException
             List_procesando.Items.Add("Error:ProcesoNotificarSMSEntrada" & ex.Message)
             log.WriteErrorToLog("Error:ProcesoNotificarSMSEntrada:" & ex.Message)
