@@ -63,9 +63,15 @@ Public Class ClientTests
             End Using
             Assert.Equal("Error al conectar a la Base de datos !", f.lbl_statusbar.Text)
 
+            ' The new connection is logged without its password.
+            Dim logFile = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "xunit.console", "xunit.console_" & Now.ToString("yyyyMMdd") & ".log")
+            Dim logged = If(IO.File.Exists(logFile), IO.File.ReadAllText(logFile).Length, 0)
             Using New Dialogs(Dialogs.Connect(TestDb.ConnectionString))
                 Raise(f, "btnConfigurarBD_Click")
             End Using
+            Dim added = IO.File.ReadAllText(logFile).Substring(logged)
+            Assert.Contains("Nueva conexión:", added)
+            Assert.DoesNotContain(TestDb.ConnectionString, added)
             settings.Reload()
             Assert.Equal(TestDb.ConnectionString, settings.conexion)
             Assert.Equal("Conectado...", f.lbl_statusbar.Text)

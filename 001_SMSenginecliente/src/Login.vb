@@ -52,7 +52,8 @@ Public Class Login
         End Try
         ' Runs even if saving failed, so the status bar still reports the chosen connection.
         testConexion()
-        log.WriteToLog("Nueva conexión:" & sqlcd.ConnectionString)
+        ' The password is masked, so the log never holds it.
+        log.WriteToLog("Nueva conexión:" & System.Text.RegularExpressions.Regex.Replace(sqlcd.ConnectionString, "(?i)(password|pwd)\s*=[^;]*", "$1=*****"))
     End Sub
     ''' <summary>
     ''' A lookup or conversion failure is only logged, so the settings keep their previously saved
@@ -167,6 +168,7 @@ Public Class Login
         Try
             Dim ta As New ds_mensajesTableAdapters.messagesTableAdapter
             ta.Connection.Open()
+            ta.Connection.Close()
             lbl_statusbar.Text = "Conectado..."
         Catch ex As Exception
             lbl_statusbar.Text = "Error al conectar a la Base de datos !"
