@@ -75,6 +75,11 @@ Public Class ServerLoadTests
         Raise(f, "TimerCargar_Tick")
         Assert.True(WaitFor(Function() CInt(TestDb.Exec("SELECT COUNT(*) FROM messages")) = 1))
         Assert.Equal("70044556 PENDIENTE AUTOMATICO Su pedido llego-ZALTENO", Texts()(0))
+        ' A later tick in the same minute, after the load has ended, loads nothing again.
+        WaitFor(Function() Not f.ProcesoCargaAutomaticaCuotas.IsBusy)
+        Raise(f, "TimerCargar_Tick")
+        WaitFor(Function() False, 1)
+        Assert.Equal(1, CInt(TestDb.Exec("SELECT COUNT(*) FROM messages")))
     End Sub
 
     <Fact>
@@ -152,6 +157,12 @@ Public Class ServerLoadTests
         f.chklistviewModulos.Items(1).Checked = True
         Raise(f, "BtnGuardOperador_Click")
         Assert.Equal("dario REPORTES,|carla OPERADORES,REPORTES,", TestDb.Exec("SELECT string_agg(usuario || ' ' || modulos, '|' ORDER BY id) FROM usuarios"))
+
+        ' Sorted by user, as a click on the grid's header sorts it, the operator shown is the one deleted.
+        f.UsuariosBindingSource.Sort = "usuario"
+        f.UsuariosBindingSource.Position = 0
+        Raise(f, "BtnElimOperador_Click")
+        Assert.Equal("dario", TestDb.Exec("SELECT string_agg(usuario, '|') FROM usuarios"))
     End Sub
 
     <Fact>

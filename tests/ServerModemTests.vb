@@ -100,6 +100,9 @@ Public Class ServerModemTests
                                                Threading.Thread.Sleep(100)
                                            Loop Until ids.All(Function(id) seen.ContainsKey(id & " ENTREGADO"))
                                        End Sub)
+        ' The sending worker leaves the controls, such as the list on the tab shown, to the form's thread.
+        f.C1DockingTab1.SelectedTab = f.tab_procesando
+        Control.CheckForIllegalCrossThreadCalls = True
         Raise(f, "btn_iniciar_Click")
         Assert.True(WaitFor(Function() watcher.Wait(0), 60))
         Raise(f, "btn_detener_Click")
@@ -188,15 +191,16 @@ Public Class ServerModemTests
         Dim expanded As String = "Hola Homero, cuota 33 de 12345: " & 999.99D.ToString() & " Bs"
         Dim preview As String = expanded & "-ZALTENO"
         Assert.Equal(preview, f.txtResultadoEjemplo.Text)
-        Assert.Equal(CStr(145 - preview.Length - "ZALTENO".Length), f.lbl_caracteresRestantes.Text)
+        Assert.Equal(CStr(145 - preview.Length), f.lbl_caracteresRestantes.Text)
 
         f.txt_NumeroMensajePrueba.Text = "7001-1223"
-        ' The click hands this work to a BackgroundWorker, whose message box Mono would draw on a
-        ' second thread beside the form's; the test does the work on the form's thread.
+        ' The click hands the send to a BackgroundWorker, which leaves the controls to the form's thread.
+        Control.CheckForIllegalCrossThreadCalls = True
         Using boxes As New Dialogs
-            Raise(f, "ProcesoEnvioSMSPrueba_DoWork", New ComponentModel.DoWorkEventArgs(Nothing))
-            Assert.True(boxes.Saw("Mensaje de prueba enviado"))
+            Raise(f, "btnEnviarPruebaPlantilla_Click")
+            Assert.True(WaitFor(Function() boxes.Saw("Mensaje de prueba enviado")))
         End Using
+        Assert.True(f.btnEnviarPruebaPlantilla.Enabled)
         Assert.True(WaitFor(Function() ModemLog().Contains("to 70011223: " & expanded & vbLf)))
 
         ' Started again, twice, the template is as typed and its preview shows the company once.
@@ -306,6 +310,10 @@ Public Class ServerModemTests
 
         Raise(f, "ReiniciarContador_Click")
         Assert.Equal("0", f.txtContadorMensajes.Text)
+        ' A count past 32767, typed into the box, still reaches its notice.
+        f.NumNotificarcuandollegueA.Value = 40000
+        f.txtContadorMensajes.Text = "40000"
+        Assert.Equal(1, CInt(TestDb.Exec("SELECT COUNT(*) FROM messages WHERE body = 'Notificacion de contador: Contador actual 40000'")))
         settings.Reload()
         Assert.Equal(0, settings.contadorMensajes)
         Assert.True(settings.notificarContador)

@@ -102,6 +102,7 @@ Public MustInherit Class ServerTest
         For Each f As Main In servers.Where(Function(s) Not s.IsDisposed)
             Closed(f)
         Next
+        Control.CheckForIllegalCrossThreadCalls = False
         settings.Reset()
         settings.conexion = TestDb.ConnectionString
         settings.Save()

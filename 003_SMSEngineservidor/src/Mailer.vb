@@ -39,7 +39,8 @@ Class Mailer
         ' The MailMessage constructor rejects an empty From or To, so To must be set before
         ' sending. Several recipients can be given comma-separated.
         Dim mail As New System.Net.Mail.MailMessage(Me.From, Me.To, Me.Asunto, Me.Contenido)
-        mail.IsBodyHtml = True
+        mail.IsBodyHtml = Me.IsBodyHtml
+        If Me.Co <> "" Then mail.CC.Add(Me.Co)
 
         ' Credenciales
         Dim credenciales As New System.Net.NetworkCredential(Me.User, Me.Password)
@@ -61,15 +62,22 @@ Class Mailer
             Next
         End If
 
-        ' Enviamos el correo
-        smtpClient.Send(mail)
+        ' Enviamos el correo; the message, with its attachment files, and the client are released
+        ' whether it was sent or not.
+        Try
+            smtpClient.Send(mail)
+        Finally
+            mail.Dispose()
+            smtpClient.Dispose()
+        End Try
     End Sub
 
     Public Sub SendMailAsync()
 
         Dim smtpClient As New Net.Mail.SmtpClient(Me.SMTP, Me.Puerto)
         Dim mail As New System.Net.Mail.MailMessage(Me.From, Me.To, Me.Asunto, Me.Contenido)
-        mail.IsBodyHtml = True
+        mail.IsBodyHtml = Me.IsBodyHtml
+        If Me.Co <> "" Then mail.CC.Add(Me.Co)
 
         ' Credenciales
         Dim credenciales As New System.Net.NetworkCredential(Me.User, Me.Password)
@@ -98,6 +106,8 @@ Class Mailer
     Sub SmtpClient_OnCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         ' Get the unique identifier for this asynchronous operation.
         Dim token As String = CType(e.UserState, MailMessage).Subject
+        ' The message is done with, so its attachment files are released.
+        CType(e.UserState, MailMessage).Dispose()
 
         If e.Cancelled Then
             Console.WriteLine("Send canceled for mail with subject [{0}].", token)

@@ -122,7 +122,7 @@ Partial Public Class Main
 
             portStr = objetoSMS3.COMPort
 
-            If cboPuerto.SelectedIndex = -1 Then
+            If cboPuerto.SelectedIndex = -1 And cboPuerto.Items.Count > 0 Then
                 cboPuerto.SelectedIndex = 0
             End If
 
@@ -131,13 +131,12 @@ Partial Public Class Main
             Dim array As String() = objetoSMS3.GetAvailableCOMPorts()
             Dim iVar As Integer = 1
 
-            ' The total shown is the array's upper bound, which is one less than the number of
-            ' ports returned.
-            txtResultado.Text = "Escaneados " & iVar & " de " & array.GetUpperBound(0) & " puertos"
+            ' The total shown is the number of ports returned, each of which is probed.
+            txtResultado.Text = "Escaneados " & iVar & " de " & array.Length & " puertos"
 
 
             cboPuerto.Items.Add("Elija un puerto")
-            For i As Integer = 1 To array.GetUpperBound(0)
+            For i As Integer = 0 To array.GetUpperBound(0)
 
                 txtResultado.Text = "Detectando en " & array(i)
                 ' DoEvents lets the status text repaint before each blocking DetectModem call,
@@ -159,7 +158,7 @@ Partial Public Class Main
                     End If
                 End If
 
-                txtResultado.Text = "Escaneados " & iVar & " de " & array.GetUpperBound(0) & " puertos"
+                txtResultado.Text = "Escaneados " & iVar & " de " & array.Length & " puertos"
                 iVar += 1
 
             Next
@@ -188,9 +187,9 @@ Partial Public Class Main
 
     Public Function modemConectado() As Boolean
 
-        ' This returns True only when LibModem is "mcore" and the mcore object is connected. Every
+        ' This returns True only when LibModem is "LIB1" and the mcore object is connected. Every
         ' other path falls through to the default False.
-        If LibModem = "mcore" Then
+        If LibModem = "LIB1" Then
             If objetoSMS1.IsConnected Then
                 Return True
             Else
@@ -377,16 +376,16 @@ Partial Public Class Main
                         txtResultado.ForeColorOuter = Color.Red
                         txtEstadoModem.ForeColorOuter = Color.Red
                         txtSenalModem.Value = 0
-                        txtEstadoModem.Text = String.Empty
+                        txtModem.Text = String.Empty
                         txtRedMovil.Text = String.Empty
                     End If
                 Else
                     txtEstadoModem.Text = "Módem no encontrado"
                     txtEstadoModem.ForeColorOuter = Color.Red
                     txtResultado.Text = "Módem no encontrado"
-                    txtResultado.ForeColorOuter = Color.Green
+                    txtResultado.ForeColorOuter = Color.Red
                     txtSenalModem.Value = 0
-                    txtEstadoModem.Text = String.Empty
+                    txtModem.Text = String.Empty
                     txtRedMovil.Text = String.Empty
                     flag = False
 
@@ -446,6 +445,8 @@ Partial Public Class Main
             MessageBox.Show("Mensaje de prueba enviado", "MENSAJE DE PRUEBA", MessageBoxButtons.OK)
 
         Catch ex As Exception
+            btEnviarprueba.Text = "Enviar mensaje"
+            btEnviarprueba.Enabled = True
             MessageBox.Show(ex.Message)
             log.WriteErrorToLog(Now.ToString & " - Error en EnviarPruebadeModem:" & ex.Message)
         End Try

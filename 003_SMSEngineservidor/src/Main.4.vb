@@ -43,9 +43,9 @@ Partial Public Class Main
         ' Fixed sample values let every placeholder in the template show up in the preview.
         txtResultadoEjemplo.Text = ConvertiraPlantillaCuotas("Homero", 12345, 33, 999.99D, Now.Date, Now.Date, "Bs")
 
-        ' Remaining characters are 145 minus the preview length minus the company name length. For
-        ' example, a 100-character preview and a 10-character company name leave 35.
-        lbl_caracteresRestantes.Text = 145 - (txtResultadoEjemplo.Text.Length + My.Settings.empresa.Length)
+        ' Remaining characters are 145 minus the preview length, which already holds the company
+        ' name. For example, a 100-character preview leaves 45.
+        lbl_caracteresRestantes.Text = 145 - txtResultadoEjemplo.Text.Length
         My.Settings.Save()
     End Sub
 
@@ -103,10 +103,8 @@ Partial Public Class Main
 
     Private Sub btnConsultarSaldo_Click(sender As Object, e As EventArgs) Handles btnConsultarSaldo.Click
         Try
-            If My.Settings.ultimaConsultaSaldoAutomatica < Now Then
-                consultar_saldo()
-                ' This runs after consultar_saldo, so the stored value ends up as the current date
-                ' and time.
+            If My.Settings.ultimaConsultaSaldoAutomatica < Now And Not ProcesoConsultarSaldo.IsBusy Then
+                ProcesoConsultarSaldo.RunWorkerAsync()
                 My.Settings.ultimaConsultaSaldoAutomatica = Now
             End If
         Catch ex As Exception
@@ -163,7 +161,7 @@ Partial Public Class Main
 
     Private Sub Enviar(Ptelefono As String, Pmensaje As String)
         Try
-            If LibModem = "mcore" Then
+            If LibModem = "LIB1" Then
                 objetoSMS1.SendSMS(Ptelefono, Pmensaje, False)
             End If
             My.Settings.contadorMensajes += 1
@@ -198,9 +196,9 @@ Partial Public Class Main
             End Select
 
             ' The counter only advances when no exception was thrown. It also advances when
-            ' LibModem matches neither case and nothing was sent.
+            ' LibModem matches neither case and nothing was sent. It is shown on the form's thread.
             My.Settings.contadorMensajes += 1
-            txtContadorMensajes.Text = My.Settings.contadorMensajes
+            Invoke(New MethodInvoker(Sub() txtContadorMensajes.Text = My.Settings.contadorMensajes))
         Catch ex As SMSSendException
             texto = " Error en enviarCola. SMSSendException" & ex.Message
             registrarEvento(texto)
@@ -221,7 +219,7 @@ Partial Public Class Main
         ' still counted.
         My.Settings.contadorMensajes += 1
         txtContadorMensajes.Text = My.Settings.contadorMensajes
-        If LibModem = "mcore" Then
+        If LibModem = "LIB1" Then
             objetoSMS1.DeliveryReport = True 'Enable the needed features
             Dim wm As WapPush = objetoSMS1.WapPush() 'Create the WapPush object
 
@@ -249,6 +247,8 @@ Partial Public Class Main
                 mensaje = " Error en EnviarWapPush:"
                 registrarEvento(mensaje & ex.Message)
             Catch ex As Exception
+                mensaje = " Error en EnviarWapPush:"
+                registrarEvento(mensaje & ex.Message)
             End Try
         End If
     End Sub
@@ -310,10 +310,12 @@ Partial Public Class Main
                         damensajesin.Insert(String.Empty, Now.ToString, "SMS", stelefono, stexto)
 
 
-                        ' Numbers of 7 characters or fewer do not refill dtMensajes, so the count
-                        ' and drMensajes below still hold the rows loaded before.
+                        ' Numbers of 7 characters or fewer have no last message: dtMensajes is
+                        ' emptied, so no row of an earlier sender is mailed.
                         If stelefono.Length > 7 Then
                             daMensajes1.FillUltimoEnviadobyTelefono(dtMensajes, stelefono)
+                        Else
+                            dtMensajes.Clear()
                         End If
                         If dtMensajes.Rows.Count > 0 Then
                             Me.drMensajes = dtMensajes.Rows(0)
@@ -420,9 +422,9 @@ Partial Public Class Main
                         objetoSMS1.LogType = LogType.DONT_SAVE
                     End If
 
-                ' LIB3 logging is switched on whatever guardarlog says.
+                ' LIB3 logging follows guardarlog.
                 Case "LIB3"
-                    objetoSMS3.Log = True
+                    objetoSMS3.Log = guardarlog
                     objetoSMS3.LogPath = ruta
 
             End Select
@@ -448,6 +450,11 @@ Partial Public Class Main
     End Sub
 
     Public Sub registrarEvento(mensaje As String)
+        ' A worker (the sending, the test send) hands the list to the form's thread.
+        If InvokeRequired Then
+            Invoke(New Action(Of String)(AddressOf registrarEvento), mensaje)
+            Return
+        End If
         log.WriteErrorToLog(mensaje)
         List_procesando.Items.Add(mensaje)
     End Sub
@@ -479,18 +486,18 @@ Partial Public Class Main
 
     Private Sub consultar_saldo()
         Try
-            btnConsultarSaldo.Enabled = False
+            ' It runs on its worker, so the button and the message are set on the form's thread.
+            Invoke(New MethodInvoker(Sub() btnConsultarSaldo.Enabled = False))
             ' The returned id is ignored. EnviarCola logs its own send errors instead of throwing
             ' them.
             EnviarCola(My.Settings.saldoNro, My.Settings.saldoTexto, QueuePriority.NORMAL)
 
-            btnConsultarSaldo.Enabled = True
-            ' This stores today's date at midnight. The click handler then overwrites it with the
-            ' full current time.
+            Invoke(New MethodInvoker(Sub() btnConsultarSaldo.Enabled = True))
+            ' This stores today's date at midnight.
             My.Settings.ultimaConsultaSaldoAutomatica = Now.Date.ToString("G")
         Catch ex As Exception
-            btnConsultarSaldo.Enabled = True
-            MessageBox.Show(ex.Message)
+            Invoke(New MethodInvoker(Sub() btnConsultarSaldo.Enabled = True))
+            Invoke(New MethodInvoker(Sub() MessageBox.Show(ex.Message)))
             log.WriteErrorToLog("Error en Consultar saldo:" & ex.Message)
         End Try
     End Sub
@@ -531,14 +538,19 @@ Partial Public Class Main
             My.Settings.UltimoNumeroPrueba = txt_NumeroMensajePrueba.Text
             ' The cleaned number must be numeric. An empty field, or a field that is not a number
             ' after cleaning, gets the warning and no send.
+            ' The controls and message boxes are used on the form's thread; only the send waits
+            ' on this worker.
             If IsNumeric(xnumero) Then
+                Invoke(New MethodInvoker(Sub()
                 btnEnviarPruebaPlantilla.Text = "Enviando SMS de prueba... Espere ..."
                 btnEnviarPruebaPlantilla.Enabled = False
+                End Sub))
 
                 ' The test sends the template expanded with the sample values, not the raw text in
                 ' the box.
                 mensaje = ConvertiraPlantillaCuotas("Homero", 12345, 33, 999.99D, Now.Date, Now.Date, "Bs")
                 EnviarCola(xnumero, mensaje, QueuePriority.NORMAL)
+                Invoke(New MethodInvoker(Sub()
                 btnEnviarPruebaPlantilla.Text = "Enviar prueba"
                 btnEnviarPruebaPlantilla.Enabled = True
                 xlog = Now.ToString & "  Enviando mensaje de prueba al:" & xnumero & vbNewLine &
@@ -548,8 +560,9 @@ Partial Public Class Main
                 MessageBox.Show("Mensaje de prueba enviado al" & xnumero & "Mensaje:" & mensaje,
                                 "Mensaje de prueba enviado", MessageBoxButtons.OK,
                                 MessageBoxIcon.Information)
+                End Sub))
             Else
-                MsgBox("Escriba un numero de telefono para la prueba!", MsgBoxStyle.Exclamation, strMyAppName)
+                Invoke(New MethodInvoker(Sub() MsgBox("Escriba un numero de telefono para la prueba!", MsgBoxStyle.Exclamation, strMyAppName)))
             End If
         Catch ex As Exception
             log.WriteErrorToLog("Error en ProcesoEnvioSMSPrueba:" & ex.Message)

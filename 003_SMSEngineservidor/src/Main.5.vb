@@ -240,7 +240,7 @@ Partial Public Class Main
 
 #Region "Enviando de mensajes"
 
-    Private Sub ProcesoConsultarSaldo_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub ProcesoConsultarSaldo_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles ProcesoConsultarSaldo.DoWork
         consultar_saldo()
 
     End Sub
@@ -265,12 +265,12 @@ Partial Public Class Main
                     If dtMensajesPendiente.Rows.Count > 0 Then
                         drMensajesPendiente = dtMensajesPendiente.Rows(0)
                         xlog = Now.ToString & " Cargando mensaje:" & drMensajesPendiente.recepient & vbCrLf & " [Id:" & referencia & "] [Msg:" & drMensajesPendiente.body & "]"
-                        List_procesando.Items.Add(xlog)
+                        Invoke(New Action(Of Object)(AddressOf List_procesando.Items.Add), xlog)
                         log.WriteToLog(xlog)
                         ' Only the first pending row is sent per pass, so each pass queues one
                         ' message. A null priority falls back to NormalPriority; any other value
                         ' is passed through as stored.
-                        referencia = EnviarCola(drMensajesPendiente.recepient, drMensajesPendiente.body, IIf(IsDBNull(drMensajesPendiente.priority), QueuePriority.NormalPriority, drMensajesPendiente.priority))
+                        referencia = EnviarCola(drMensajesPendiente.recepient, drMensajesPendiente.body, If(IsDBNull(drMensajesPendiente("priority")), QueuePriority.NormalPriority, drMensajesPendiente.priority))
                         ' Stores the reference returned by EnviarCola on the row. The sending and
                         ' sent events locate rows by e.QueueMessageKey, so that reference must
                         ' match the queue key.
@@ -279,7 +279,7 @@ Partial Public Class Main
                 End If
 
             Catch ex As Exception
-                List_procesando.Items.Add(Now.ToString & "Error en. ProcesoEnviando - " & ex.Message)
+                Invoke(New Action(Of Object)(AddressOf List_procesando.Items.Add), Now.ToString & "Error en. ProcesoEnviando - " & ex.Message)
                 log.WriteErrorToLog(Now.ToString & "Error en. ProcesoEnviando - " & ex.Message)
             End Try
 
@@ -429,6 +429,8 @@ Partial Public Class Main
     End Sub
 #End Region
 #Region "Timers"
+    ''' <summary>The minute in which the automatic load last started; it starts once in that minute.</summary>
+    Dim ultimaCargaAutomatica As Date
 
     Private Sub TimerCargar_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerCargar.Tick
         Dim tiempoActual As TimeSpan = Now.TimeOfDay
@@ -438,8 +440,9 @@ Partial Public Class Main
                 If Not ProcesoCargaAutomaticaCuotas.IsBusy Then
                     ' Only the hour and minute are compared, so the timer interval must be under a
                     ' minute for a tick to land in the load minute.
-                    If tiempoActual.Hours = horaCarga.Value.Hours And tiempoActual.Minutes = horaCarga.Value.Minutes Then
-
+                    If tiempoActual.Hours = horaCarga.Value.Hours And tiempoActual.Minutes = horaCarga.Value.Minutes And
+                        ultimaCargaAutomatica <> Now.Date.Add(New TimeSpan(tiempoActual.Hours, tiempoActual.Minutes, 0)) Then
+                        ultimaCargaAutomatica = Now.Date.Add(New TimeSpan(tiempoActual.Hours, tiempoActual.Minutes, 0))
                         ProcesoCargaAutomaticaCuotas.RunWorkerAsync()
                     End If
 
@@ -536,8 +539,8 @@ Partial Public Class Main
                 ' This applies only after txtHoraSaldo, and only while the stored last automatic
                 ' query compares below today's date in "G" format.
                 If Now.TimeOfDay > txtHoraSaldo.Value Then
-                    If My.Settings.ultimaConsultaSaldoAutomatica < Now.Date.ToString("G") Then
-                        consultar_saldo()
+                    If My.Settings.ultimaConsultaSaldoAutomatica < Now.Date.ToString("G") And Not ProcesoConsultarSaldo.IsBusy Then
+                        ProcesoConsultarSaldo.RunWorkerAsync()
                     End If
                 End If
             End If

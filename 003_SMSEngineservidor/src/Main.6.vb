@@ -37,11 +37,10 @@ Partial Public Class Main
     Private Sub BtnElimOperador_Click(sender As Object, e As EventArgs) Handles BtnElimOperador.Click
 
         Try
-            ' Position is -1 when there are no users. It is used directly as an index into
-            ' usuarios.Rows, so it points at the right row only while the binding source keeps the
-            ' table's own order.
+            ' Position is -1 when there are no users. The current item is the row shown, whatever
+            ' the sort or filter of the binding source.
             If UsuariosBindingSource.Position >= 0 Then
-                DsMensajes.usuarios.Rows(UsuariosBindingSource.Position).Delete()
+                CType(UsuariosBindingSource.Current, DataRowView).Row.Delete()
                 ' Delete only marks the row. UpdateAll sends that deletion to the database.
                 TableAdapterManager.UpdateAll(DsMensajes)
             End If
@@ -132,7 +131,7 @@ Partial Public Class Main
                         IO.Directory.CreateDirectory(path)
                     End If
                     objetoSMS3.LogPath = path 'Ruta donde se creará el archivo "logs1.slog"
-                    objetoSMS3.Log = True
+                    objetoSMS3.Log = chk_logModem.Checked
 
             End Select
         Catch ex As Exception
@@ -325,12 +324,12 @@ Partial Public Class Main
     ''' </summary>
     Private Sub txtContadorMensajes_TextChanged(sender As Object, e As EventArgs) Handles txtContadorMensajes.TextChanged
         'tambien lo hago por si cambia manualmente el text box
-        Dim contadorActual As Short
+        Dim contadorActual As Integer
 
         Try
             'filtro para que no vaya vacío
             If txtContadorMensajes.Text.Length > 0 Then
-                ' Text that is not a number, or a value outside Short range, throws and is only
+                ' Text that is not a number, or a value outside Integer range, throws and is only
                 ' logged.
                 contadorActual = CInt(txtContadorMensajes.Text)
                 ' The thresholds use equality, so a counter that jumps past the value never

@@ -54,6 +54,8 @@ Partial Public Class Main
     Dim xFiltro As String
 
     Dim LibModem As String
+    ''' <summary>Runs the balance query, which waits for room in the modem queue, off the form's thread.</summary>
+    Dim WithEvents ProcesoConsultarSaldo As New System.ComponentModel.BackgroundWorker
 
     Dim TextoMensaje As String
 
