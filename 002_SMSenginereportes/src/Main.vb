@@ -79,7 +79,7 @@ Public Class Main
             MessagesTableAdapter.FillByfecha(Dsreportes.messages, Me.desde1.Value, Me.hasta1.Value)
             gridEnviados.Update()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub actualizar2_Click(sender As System.Object, e As System.EventArgs) Handles actualizar2.Click
@@ -87,7 +87,7 @@ Public Class Main
             MessagesInTableAdapter.FillByfecha(Dsreportes.messagesIn, Me.desde2.Value, Me.hasta2.Value)
             Me.gridRecibidos.Update()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub actualizar3_Click(sender As System.Object, e As System.EventArgs) Handles actualizar3.Click
@@ -95,7 +95,7 @@ Public Class Main
             LogCargadeDatosTableAdapter.FillByfecha(Dsreportes.logCargadeDatos, Me.desde3.Value, Me.hasta3.Value)
             Me.gridCargas.Update()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -278,6 +278,7 @@ Public Class Main
 
             Dim testadapter As New SMSengine_reportes.dsreportesTableAdapters.messagesInTableAdapter
             testadapter.Connection.Open()
+            testadapter.Connection.Close()
 
             lbl_statusbar.Text = "Conectado..."
 
