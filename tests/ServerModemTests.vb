@@ -149,6 +149,9 @@ Public Class ServerModemTests
         Connect(f)
         Dim offThread As Boolean
         AddHandler f.DsMensajes.messagesIn.TableCleared, Sub() offThread = offThread OrElse f.InvokeRequired
+        ' The inbox worker leaves the list on the tab shown, and the rest of the form, to the form's thread.
+        f.C1DockingTab1.SelectedTab = f.tab_procesando
+        Control.CheckForIllegalCrossThreadCalls = True
         Raise(f, "TimerSMSEntrada_Tick")
         Assert.True(WaitFor(Function() Received("SMS", "70000006") = 1 AndAlso f.DsMensajes.messagesIn.Rows.Count = 2))
         Assert.False(offThread)

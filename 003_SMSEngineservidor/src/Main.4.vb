@@ -294,7 +294,7 @@ Partial Public Class Main
                 Try
                     miInbox.Refresh()
                 Catch ex As SMSReadException
-                    List_procesando.Items.Add("Error en refresh Inbox:" & ex.Message)
+                    Invoke(New Action(Of Object)(AddressOf List_procesando.Items.Add), "Error en refresh Inbox:" & ex.Message)
                     log.WriteErrorToLog("Error en refresh Inbox:" & ex.Message)
                 End Try
 
@@ -305,7 +305,7 @@ Partial Public Class Main
                         stexto = mensajes.Text
                         strtexto = mensajes.TimeStamp.ToString("dd/MM/yyyy HH:mm:ss")
                         nro = Now & " Nuevo SMS entrante. Numero:" & stelefono & " Mensaje:" & stexto
-                        List_procesando.Items.Add(nro)
+                        Invoke(New Action(Of Object)(AddressOf List_procesando.Items.Add), nro)
                         log.WriteToLog(nro)
                         damensajesin.Insert(String.Empty, Now.ToString, "SMS", stelefono, stexto)
 
@@ -348,7 +348,7 @@ Partial Public Class Main
                         ' again on the next read.
                         miInbox.Clear() 'Once we read all the SMS, we delete them. (Recommended).
                     Catch ex As Exception
-                        List_procesando.Items.Add("Error al borrar Inbox:" & ex.Message)
+                        Invoke(New Action(Of Object)(AddressOf List_procesando.Items.Add), "Error al borrar Inbox:" & ex.Message)
                         log.WriteErrorToLog("Error al borrar Inbox:" & ex.Message)
                     End Try
                 End If
@@ -361,10 +361,10 @@ Partial Public Class Main
                 Throw ex.InnerException
             End Try
         Catch ex As GeneralException
-            List_procesando.Items.Add("Error:ProcesoNotificarSMSEntrada" & ex.Message)
+            Invoke(New Action(Of Object)(AddressOf List_procesando.Items.Add), "Error:ProcesoNotificarSMSEntrada" & ex.Message)
             log.WriteErrorToLog("Error:ProcesoNotificarSMSEntrada:" & ex.Message)
         Catch ex As Exception
-            List_procesando.Items.Add("Error Evento nuevo mensaje recibido:" & ex.Message)
+            Invoke(New Action(Of Object)(AddressOf List_procesando.Items.Add), "Error Evento nuevo mensaje recibido:" & ex.Message)
             log.WriteErrorToLog("Error Evento nuevo mensaje recibido:" & ex.Message)
         End Try
     End Sub
@@ -467,7 +467,7 @@ Partial Public Class Main
                 My.Settings.emailUser.Length = 0 Or My.Settings.emailPass.Length = 0 Or
                 My.Settings.emailRecibidos.Length = 0) Then
                 mensaje = Now & "Error al enviar email. Configure la cuenta de correo para enviar email"
-                List_procesando.Items.Add(mensaje)
+                Invoke(New Action(Of Object)(AddressOf List_procesando.Items.Add), mensaje)
 
                 log.WriteToLog(mensaje)
                 Return
