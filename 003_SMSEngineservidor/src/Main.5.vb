@@ -434,6 +434,7 @@ Partial Public Class Main
 
     Private Sub TimerCargar_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerCargar.Tick
         Dim tiempoActual As TimeSpan = Now.TimeOfDay
+        Dim minutoActual As Date = Now.Date.Add(New TimeSpan(tiempoActual.Hours, tiempoActual.Minutes, 0))
         Try
 
             If chkCargarAutomaticamente.Checked Then
@@ -441,8 +442,8 @@ Partial Public Class Main
                     ' Only the hour and minute are compared, so the timer interval must be under a
                     ' minute for a tick to land in the load minute.
                     If tiempoActual.Hours = horaCarga.Value.Hours And tiempoActual.Minutes = horaCarga.Value.Minutes And
-                        ultimaCargaAutomatica <> Now.Date.Add(New TimeSpan(tiempoActual.Hours, tiempoActual.Minutes, 0)) Then
-                        ultimaCargaAutomatica = Now.Date.Add(New TimeSpan(tiempoActual.Hours, tiempoActual.Minutes, 0))
+                        ultimaCargaAutomatica <> minutoActual Then
+                        ultimaCargaAutomatica = minutoActual
                         ProcesoCargaAutomaticaCuotas.RunWorkerAsync()
                     End If
 
