@@ -395,9 +395,9 @@ Partial Public Class Main
         CType(Me.EstadoTodosEnviosBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PlantillasBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeRibbonAndTabs()
+        InitializeListsAndMessages()
+        InitializeDataAndForm()
     End Sub
 
 End Class
