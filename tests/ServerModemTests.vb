@@ -29,7 +29,7 @@ Public Class ServerModemTests
         settings.Puerto = "COM9"
         Dim f As Main = Started()
         Using boxes As New Dialogs
-            Raise(f, "btBuscar_Click")
+            Raise(f, "btnBuscar_Click")
             Assert.True(boxes.Saw("Modem encontrado en COM4"))
         End Using
         Assert.Equal("COM4 conectado", f.txtEstadoModem.Text)
@@ -62,7 +62,7 @@ Public Class ServerModemTests
         Dim f As Main = Started()
         f.txtTelefono.Text = "70011223"
         Using boxes As New Dialogs
-            Raise(f, "btEnviarpruebadeModem_Click")
+            Raise(f, "btEnviarprueba_Click")
             Assert.True(boxes.Saw("Mensaje de prueba enviado"))
         End Using
         Assert.Equal("PENDIENTE PRUEBA 70011223", TestDb.Exec("SELECT status || ' ' || type || ' ' || recepient FROM messages"))
@@ -83,7 +83,7 @@ Public Class ServerModemTests
         f.cantEnCola.Value = 1
         Raise(f, "cantEnCola_ChangeCommited")
         f.pausarCola.Value = 14
-        Raise(f, "pausarCola_ValueChanged")
+        Raise(f, "pausarCola_ChangeCommitted")
         Dim ids As Integer() = Enumerable.Range(1, 3).Select(Function(i) AddPending("7000000" & i)).ToArray()
         Dim first As Integer = ids(0), second As Integer = ids(1)
         Dim tomorrow As Integer = AddPending("70000009", Now.AddDays(1))
@@ -103,7 +103,7 @@ Public Class ServerModemTests
         ' The sending worker leaves the controls, such as the list on the tab shown, to the form's thread.
         f.C1DockingTab1.SelectedTab = f.tab_procesando
         Control.CheckForIllegalCrossThreadCalls = True
-        Raise(f, "btn_iniciar_Click")
+        Raise(f, "btnIniciar_Click")
         Assert.True(WaitFor(Function() watcher.Wait(0), 60))
         Raise(f, "btn_detener_Click")
         Assert.All(ids, Sub(id) Assert.Contains(id & " ENVIADO", seen.Keys))
@@ -140,7 +140,7 @@ Public Class ServerModemTests
         Receive("inbox", "70000005", "por boton")
         Dim f As Main = Started()
         Connect(f)
-        Raise(f, "Button1_Click")
+        Raise(f, "RecibirMensajes_Click")
         Assert.Equal(1, Received("SMS", "70000005"))
         Assert.Equal(1, f.DsMensajes.messagesIn.Rows.Count)
 
@@ -256,15 +256,15 @@ Public Class ServerModemTests
         Dim f As Main = Started()
 
         Using boxes As New Dialogs(Dialogs.Press("No"))
-            Raise(f, "btnCorregiryEnviar_Click")
-            Raise(f, "btnReagendaryEnviar1_Click")
+            Raise(f, "btnReagendaryEnviar_Click")
+            Raise(f, "btnReagendaryEnviarHoy_Click")
             Assert.True(boxes.Saw("Reagendar 4 mensajes para enviar?"))
             Assert.True(boxes.Saw("Reagendar 2 mensajes para enviar?"))
         End Using
         Assert.Equal(0, CInt(TestDb.Exec("SELECT COUNT(*) FROM messages WHERE status = 'PENDIENTE'")) - 2)
 
         Using New Dialogs(Dialogs.Press("Yes"))
-            Raise(f, "btnCorregiryEnviar_Click")
+            Raise(f, "btnReagendaryEnviar_Click")
         End Using
         For Each id In oldStuck
             Assert.Equal("PENDIENTE " & Today.ToString("yyyy-MM-dd"), TestDb.Exec("SELECT status || ' ' || CAST(scheduled AS date) FROM messages WHERE id = @p0", id))
@@ -303,7 +303,7 @@ Public Class ServerModemTests
         ' the pause ask for from the sending worker must happen there.
         Dim offThread As Boolean
         AddHandler f.DsMensajes.messages.TableCleared, Sub() offThread = offThread OrElse f.InvokeRequired
-        Raise(f, "btn_iniciar_Click")
+        Raise(f, "btnIniciar_Click")
         Assert.True(WaitFor(Function() f.btnIniciar.Enabled AndAlso Not f.ProcesoEnviandoSMS.IsBusy, 60))
         Assert.False(offThread)
         Assert.Equal("4", f.txtContadorMensajes.Text)
@@ -365,7 +365,7 @@ Public Class ServerModemTests
         f.HoraDesde.Value = New TimeSpan(Now.Hour, Now.Minute, 0)
         f.HoraHasta.Value = f.HoraDesde.Value
         Dim id As Integer = AddPending("70000001")
-        Raise(f, "btn_iniciar_Click")
+        Raise(f, "btnIniciar_Click")
         WaitFor(Function() False, 2)
         Raise(f, "btn_detener_Click")
         Assert.Equal("PENDIENTE", Status(id))

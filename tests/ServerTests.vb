@@ -54,7 +54,7 @@ Public Class ServerTests
         Raise(f, "HoraHasta_changeCommitted")
         f.chkEnviarAutomaticamente.Checked = True
         f.numActualizarGrid.Value = 5
-        Raise(f, "numActualizarGrid_ValueChanged")
+        Raise(f, "numActualizarGrid_ChangeCommitted")
         Closed(f)
         settings.Reload()
         Assert.Equal(New TimeSpan(18, 30, 0), settings.horahasta)

@@ -4,7 +4,7 @@ Public Class Login
         Windows
         Usuario
     End Enum
-    Private da As New ds_loginTableAdapters.a
+    Private da As New ds_loginTableAdapters.QueriesTableAdapter
     Private usuario As Integer = 0
     'variable para llevar el registro de la aplicacion componente externo 
     Private Shared log As New ApplicationLogFile(ApplicationLogFile.DateEncodingType.YYYYMMDD, True, DateFormat.GeneralDate)
@@ -61,7 +61,7 @@ Public Class Login
     ''' </summary>
     Protected Sub cargar_configuracion()
         Try
-            Dim da As New ds_loginTableAdapters.a
+            Dim da As New ds_loginTableAdapters.QueriesTableAdapter
             My.Settings.AUT_WINDOWS = CBool(da.TraerValorConfig("AUT_WINDOWS"))
             My.Settings.AUT_ROL = CStr(da.TraerValorConfig("AUT_ROL"))
             My.Settings.Save()

@@ -1,7 +1,7 @@
 Namespace ds_loginTableAdapters
 
     ''' <summary>The queries of the operators' sign-in, on the tables usuarios and config.</summary>
-    Public Class a
+    Public Class QueriesTableAdapter
         Inherits TableAdapterBase
 
         ''' <summary>How many operators have this user name.</summary>

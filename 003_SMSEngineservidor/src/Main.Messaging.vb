@@ -21,7 +21,7 @@ Partial Public Class Main
         My.Settings.Save()
     End Sub
 
-    Private Sub HoraSaldo_ValueChanged(sender As Object, e As EventArgs) Handles txtHoraSaldo.ChangeCommitted
+    Private Sub txtHoraSaldo_ChangeCommitted(sender As Object, e As EventArgs) Handles txtHoraSaldo.ChangeCommitted
         My.Settings.saldoHoraConsulta = txtHoraSaldo.Value.ToString
         My.Settings.Save()
     End Sub
@@ -60,7 +60,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub btn_iniciar_Click(sender As Object, e As EventArgs) Handles btnIniciar.Click
+    Private Sub btnIniciar_Click(sender As Object, e As EventArgs) Handles btnIniciar.Click
         EjecutarProcesoEnviarMensajes()
     End Sub
 
@@ -83,7 +83,7 @@ Partial Public Class Main
         End Select
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles RecibirMensajes.Click
+    Private Sub RecibirMensajes_Click(sender As Object, e As EventArgs) Handles RecibirMensajes.Click
 
 
         leer_inbox()

@@ -12,7 +12,7 @@ Partial Public Class Main
         My.Settings.BitsParada = lsBitsParada.Text
     End Sub
 
-    Private Sub txtPuerto_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPuerto.SelectedIndexChanged
+    Private Sub cboPuerto_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPuerto.SelectedIndexChanged
         ' The connect methods read the port from this setting, not from the combo. Saving
         ' immediately keeps the two in step across restarts.
         My.Settings.Puerto = cboPuerto.Text
@@ -49,7 +49,7 @@ Partial Public Class Main
     End Function
 
 
-    Private Sub btBuscar_Click(sender As Object, e As EventArgs) Handles btnBuscar.Click
+    Private Sub btnBuscar_Click(sender As Object, e As EventArgs) Handles btnBuscar.Click
 
         cboPuerto.Items.Clear()
         ' Any other LibModem value leaves the port list cleared and empty.
@@ -392,7 +392,7 @@ Partial Public Class Main
                     ' If the user answers Yes, the search runs and the method returns. The IsError
                     ' report below is then skipped.
                     If MsgBox("No se ha encontrado el modem de su configuración" & vbCrLf + vbCrLf & " Desea autodetectar?", MsgBoxStyle.YesNo, "Autodetectar modem?") = MsgBoxResult.Yes Then
-                        btBuscar_Click(Nothing, Nothing)
+                        btnBuscar_Click(Nothing, Nothing)
                         Exit Sub
                     End If
 
@@ -423,7 +423,7 @@ Partial Public Class Main
         My.Settings.TelefonoPrueba = txtTelefono.Text
     End Sub
 
-    Private Sub btEnviarpruebadeModem_Click(sender As Object, e As EventArgs) Handles btEnviarprueba.Click
+    Private Sub btEnviarprueba_Click(sender As Object, e As EventArgs) Handles btEnviarprueba.Click
         Try
 
             ' Only an empty or blank number is rejected. The format is not checked.

@@ -53,7 +53,7 @@ Partial Public Class Main
         ParametrosTableAdapter.FillByMODULOS(DsMensajes.parametros)
     End Sub
 
-    Private Sub RibbonTab6_Select(sender As Object, e As EventArgs) Handles rtUsuarios.Select
+    Private Sub rtUsuarios_Select(sender As Object, e As EventArgs) Handles rtUsuarios.Select
         C1DockingTab1.SelectedTab = tab_usuarios
     End Sub
 
@@ -114,7 +114,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub chk_guardarLog1_CheckedChanged(sender As Object, e As EventArgs) Handles chk_logModem.CheckedChanged
+    Private Sub chk_logModem_CheckedChanged(sender As Object, e As EventArgs) Handles chk_logModem.CheckedChanged
         Try
 
             Dim path As String
@@ -178,12 +178,12 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub txtTextoSaldo_ChangeCommitted(sender As Object, e As EventArgs) Handles SaldoTexto.ChangeCommitted
+    Private Sub SaldoTexto_ChangeCommitted(sender As Object, e As EventArgs) Handles SaldoTexto.ChangeCommitted
         My.Settings.saldoTexto = SaldoTexto.Text
         My.Settings.Save()
     End Sub
 
-    Private Sub numNroSaldo_ValueChanged(sender As Object, e As EventArgs) Handles SaldoNro.ChangeCommitted
+    Private Sub SaldoNro_ChangeCommitted(sender As Object, e As EventArgs) Handles SaldoNro.ChangeCommitted
         My.Settings.saldoNro = SaldoNro.Text
         My.Settings.Save()
     End Sub
@@ -194,7 +194,7 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub pausarCola_ValueChanged(sender As Object, e As EventArgs) Handles pausarCola.ChangeCommitted
+    Private Sub pausarCola_ChangeCommitted(sender As Object, e As EventArgs) Handles pausarCola.ChangeCommitted
         My.Settings.PausarCola = pausarCola.Text
         My.Settings.Save()
     End Sub
@@ -206,7 +206,7 @@ Partial Public Class Main
         Process.Start("explorer.exe", IO.Path.GetDirectoryName(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\" & My.Settings.logs & "\"))
     End Sub
 
-    Private Sub btnCorregiryEnviar_Click(sender As Object, e As EventArgs) Handles btnReagendaryEnviar.Click
+    Private Sub btnReagendaryEnviar_Click(sender As Object, e As EventArgs) Handles btnReagendaryEnviar.Click
         ' The count is held in a Short. A result above 32767 throws, the error is logged, and
         ' nothing is rescheduled.
         Dim CantAntiguos As Short = 0
@@ -257,7 +257,7 @@ Partial Public Class Main
         C1FlexGrid4.ClearFilter()
     End Sub
 
-    Private Sub btnReagendaryEnviar1_Click(sender As Object, e As EventArgs) Handles btnReagendaryEnviarHoy.Click
+    Private Sub btnReagendaryEnviarHoy_Click(sender As Object, e As EventArgs) Handles btnReagendaryEnviarHoy.Click
         Dim CantAntiguos As Short = 0
         'cantidad de mensajes
         Try
@@ -303,7 +303,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub checkNotificarContador_CheckedChanged(sender As Object, e As EventArgs) Handles chkNotificarContador.CheckedChanged
+    Private Sub chkNotificarContador_CheckedChanged(sender As Object, e As EventArgs) Handles chkNotificarContador.CheckedChanged
         My.Settings.notificarContador = chkNotificarContador.Checked
         My.Settings.Save()
     End Sub

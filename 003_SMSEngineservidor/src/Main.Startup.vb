@@ -463,7 +463,7 @@ Partial Public Class Main
     ''' This is bound to ChangeCommitted. It stores the new value but does not change
     ''' TimerGrid.Interval, which is only set when the configuration loads.
     ''' </summary>
-    Private Sub numActualizarGrid_ValueChanged(sender As Object, e As EventArgs) Handles numActualizarGrid.ChangeCommitted
+    Private Sub numActualizarGrid_ChangeCommitted(sender As Object, e As EventArgs) Handles numActualizarGrid.ChangeCommitted
 
         My.Settings.actualizarGrid = numActualizarGrid.Value
         My.Settings.Save()
