@@ -133,10 +133,8 @@ Public Class Login
     ''' <returns> true/false </returns>
     ''' <remarks>Ej.: PermisoModulo("1.Inicio,2.Nuevo informe,3.Configuracion")</remarks>
     Function PermisoModulo(ByVal modulos As String) As Boolean
-        Dim lista As String
         Dim itemsArray() As String
-        lista = modulos
-        itemsArray = Split(lista, ",")
+        itemsArray = Split(modulos, ",")
         For Each i As String In itemsArray
             ' Whole items must match exactly and case-sensitively, with no trimming, so "1.Inicio,
             ' 2.Nuevo" yields " 2.Nuevo", which does not equal "2.Nuevo".
@@ -153,9 +151,6 @@ Public Class Login
         ' Create a WindowsPrincipal based on 
         ' the current Windows identity.
         Dim currentPrincipal As New WindowsPrincipal(currentIdentity)
-
-        ' Get the user name. 
-        Dim userName As String = currentIdentity.Name
 
         ' Determine if the user belongs
         ' to the specified role.

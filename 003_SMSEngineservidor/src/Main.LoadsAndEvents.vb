@@ -32,7 +32,6 @@ Partial Public Class Main
         Dim modificarcarga As Integer
         Try
             daCargarMensajes.Fill(dtCargarMensajes, fechacarga)
-            Dim xrecord As Integer = dtCargarMensajes.Rows.Count
 
         Catch ex As Exception
             log.WriteErrorToLog("Error en CargarMensajes" & ex.Message)
@@ -98,7 +97,6 @@ Partial Public Class Main
         Try
 
             daCargarCuotas.Fill(dtCargarCuotas, fechacarga)
-            Dim xrecord As Integer = dtCargarCuotas.Rows.Count
         Catch ex As Exception
             log.WriteErrorToLog("Error en CargarCuotas:" & ex.Message)
         End Try
@@ -598,7 +596,7 @@ Partial Public Class Main
         ' EndEdit commits the pending edit to the dataset before UpdateAll writes it. Without it,
         ' the row being edited would not be saved. Mono's EndEdit does not take the values from the
         ' bound controls as .NET does, so they are written to the row first.
-        For Each b As Binding In CType(Me.BindingContext(Me.UsuariosBindingSource), CurrencyManager).Bindings
+        For Each b As Binding In Me.BindingContext(Me.UsuariosBindingSource).Bindings
             b.WriteValue()
         Next
         Me.UsuariosBindingSource.EndEdit()

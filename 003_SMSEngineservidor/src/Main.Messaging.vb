@@ -531,7 +531,7 @@ Partial Public Class Main
 
     Private Sub ProcesoEnvioSMSPrueba_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) _
         Handles ProcesoEnvioSMSPrueba.DoWork
-        Dim mensaje As String = txt_textoplantailla.Text
+        Dim mensaje As String
         Dim xnumero As String =
                 limpiarnumero(txt_NumeroMensajePrueba.Text)
         Try

@@ -33,8 +33,6 @@ Partial Public Class Main
 
         Try
 
-            listaPuertosSerie = New List(Of String)
-
             For Each str In My.Computer.Ports.SerialPortNames
                 listaPuertosSerie.Add(str)
             Next str
@@ -88,7 +86,7 @@ Partial Public Class Main
             Next
             ' The combo is filled from the port list even after a modem was accepted above.
             For i As Integer = 0 To availablePorts.Count - 1
-                cboPuerto.Items.Add(availablePorts.Item(i).ToString)
+                cboPuerto.Items.Add(availablePorts.Item(i))
             Next
             If availablePorts.Count = 0 Then
                 MsgBox("No se han detectado puertos de modem en su equipo, asegúrese de que están correctamente configurados.", MsgBoxStyle.Information)
@@ -120,8 +118,6 @@ Partial Public Class Main
                 availablePortsLst.Add(element)
             Next
 
-            portStr = objetoSMS3.COMPort
-
             If cboPuerto.SelectedIndex = -1 And cboPuerto.Items.Count > 0 Then
                 cboPuerto.SelectedIndex = 0
             End If
@@ -149,9 +145,9 @@ Partial Public Class Main
                     ' shown after the scan.
                     bErrorVar = True
                     If MessageBox.Show("Modem encontrado en " & modemStr & ".  Usar este modem?" & vbCrLf & "Click No para seguir buscando", "SMS Motor", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                        txtResultado.Text = "Conectado a " & array(i).ToString()
-                        My.Settings.Puerto = array(i).ToString()
-                        cboPuerto.Text = array(i).ToString()
+                        txtResultado.Text = "Conectado a " & array(i)
+                        My.Settings.Puerto = array(i)
+                        cboPuerto.Text = array(i)
                         ' Accepting a modem stops the scan, so the combo then lists only the ports
                         ' found up to this one.
                         Exit For
@@ -584,12 +580,11 @@ Partial Public Class Main
         'si check email is valid
         If Utils.CheckEmail(Me.txtEmailReportedeCarga.Text) Then
             Try
-                Dim emailinfo = Me.txtEmailReportedeCarga.Text
                 My.Settings.emailReporteCargas = txtEmailReportedeCarga.Text
                 My.Settings.Save()
                 ' The setting is saved before the database update. If the update fails, only the
                 ' setting holds the new address.
-                Dim res As Short = daConfig.UpdateEmailReportes(emailinfo)
+                daConfig.UpdateEmailReportes(txtEmailReportedeCarga.Text)
             Catch ex As Exception
                 log.WriteErrorToLog("Error en config UpdateEmailReportes:" & ex.Message)
             End Try
@@ -605,7 +600,7 @@ Partial Public Class Main
             ' Here the validity check is inside the Try, so errors from CheckEmail are logged too.
             If Utils.CheckEmail(emailinfo) Then
                 My.Settings.emailRecibidos = emailinfo
-                Dim res As Short = daConfig.UpdateEmailSmsRecibidos(emailinfo)
+                daConfig.UpdateEmailSmsRecibidos(emailinfo)
             Else
                 MsgBox("La dirección de email no es válida")
             End If
@@ -632,10 +627,9 @@ Partial Public Class Main
         'si check email is valid
         If Utils.CheckEmail(Me.txtNotificacionesCredito.Text) Then
             Try
-                Dim emailinfo = Me.txtNotificacionesCredito.Text
                 My.Settings.emailNotificacionesCredito = txtNotificacionesCredito.Text
                 My.Settings.Save()
-                Dim res As Short = daConfig.UpdateEmailCredito(emailinfo)
+                daConfig.UpdateEmailCredito(txtNotificacionesCredito.Text)
             Catch ex As Exception
                 log.WriteErrorToLog("Error en config UpdateEmailCredito:" & ex.Message)
             End Try

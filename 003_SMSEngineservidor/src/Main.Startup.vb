@@ -322,14 +322,12 @@ Partial Public Class Main
             Else
 
                 cargar_configuracion_predeterminada()
-                Dim rta = MessageBox.Show("Por favor revise el puerto del modem", "Error de configuración", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Por favor revise el puerto del modem", "Error de configuración", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             chk_guardarLog.Checked = My.Settings.log
 
-            Dim tci = TimerCargar.Interval
-            Dim tsi = TimerSaldo.Interval
             ' Any interval under 5 s is replaced with 18,000,000 ms, which is 5 hours.
-            If tsi < 5000 Then TimerSaldo.Interval = 18000000
+            If TimerSaldo.Interval < 5000 Then TimerSaldo.Interval = 18000000
 
             If My.Settings.actualizarGrid > 0 Then
                 ' The setting is in minutes. For example, 3 becomes 3 × 1000 × 60 = 180,000 ms.
